@@ -1,0 +1,63 @@
+Partial Class window_main
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents show_image_p2 As System.Windows.Forms.PictureBox
+    Friend WithEvents image_menu As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents image_center As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents image_center_horizontal As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents image_center_vertical As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents image_align_top As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents image_align_bottom As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents image_align_left As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents image_align_right As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator13 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Panel13 As System.Windows.Forms.Panel
+    Friend WithEvents Panel14 As System.Windows.Forms.Panel
+    Friend WithEvents music_menu As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents music_note As System.Windows.Forms.PictureBox
+    Friend WithEvents scan_music As System.Windows.Forms.Timer
+    Friend WithEvents ToolStripSeparator16 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents LANMERENSmackdownExclusiveToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LoadNamesFromZalmetracomToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents panel_color_p1 As System.Windows.Forms.Panel
+    Friend WithEvents player_colors As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents player_color_default As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents player_color_green As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents player_color_red As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents player_color_blue As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents player_color_dark As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents player_color_light As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents character_swap As System.Windows.Forms.Button
+    Friend WithEvents VisitSiteToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AboutToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents irc_manager_btn As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Panel11 As System.Windows.Forms.Panel
+    Friend WithEvents player_color_rainbow As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Panel19 As System.Windows.Forms.Panel
+    Friend WithEvents TableLayoutPanel4 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Panel21 As System.Windows.Forms.Panel
+    Friend WithEvents Panel22 As System.Windows.Forms.Panel
+    Friend WithEvents field_co2 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox2 As System.Windows.Forms.TextBox
+    Friend WithEvents Panel23 As System.Windows.Forms.Panel
+    Friend WithEvents field_tw1 As System.Windows.Forms.TextBox
+    Friend WithEvents Panel24 As System.Windows.Forms.Panel
+    Friend WithEvents field_tw2 As System.Windows.Forms.TextBox
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage3 As System.Windows.Forms.TabPage
+    Friend WithEvents TableLayoutPanel1 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents Panel18 As System.Windows.Forms.Panel
+    Friend WithEvents field_an As System.Windows.Forms.TextBox
+    Friend WithEvents Panel20 As System.Windows.Forms.Panel
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents current_field_id As System.Windows.Forms.Label
+    Friend WithEvents ToolStripSeparator14 As System.Windows.Forms.ToolStripSeparator
+
+End Class
