@@ -107,14 +107,14 @@ Partial Public Class window_flash
 
 
         Dim windows = From e In (My.Settings.internal_xml.Descendants("scenes")(0).Elements) _
-                Where e.Attributes("name").Value = flash_scene.SelectedItem Select e
+                Where e.Attribute("name").Value = flash_scene.SelectedItem Select e
 
 
         If windows.Count > 0 Then
 
             ' Matching uses the same cleanVal form of the field name that was written into the
             ' name attribute.
-            Dim targets = From t In windows.Elements Where t.Attributes("name").Value = cleanVal(flash_field.SelectedItem)
+            Dim targets = From t In windows.Elements Where t.Attribute("name").Value = cleanVal(flash_field.SelectedItem)
                     Select t
 
             ' The window is replaced only when exactly one match exists in the scene. With no

@@ -303,7 +303,7 @@ Partial Public Class window_main
             ' The newline string is passed where a character is expected, so the split happens on
             ' its first character. Trim then removes what is left of each line ending. Example:
             ' "ann" CR LF "bob" gives "ann" and "bob". A trailing line break adds one empty name.
-            For Each val In getjohns.Split(Environment.NewLine)
+            For Each val As String In getjohns.Split(Environment.NewLine)
                 My.Settings.internal_settings.<brivivel-settings>(0).<autocomplete>(0).<names>(0).Add(New XElement("name", val.ToString.Trim()))
             Next
             updateAutoComplete()

@@ -40,12 +40,12 @@ Partial Public Class window_main
     Private Sub ToolStripMenuItem3_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem3.Click
         ' The "/" gives a Double, which is rounded when stored as Integer. For example, a main
         ' window 800 wide at X 100 with a 400 wide dialog gives X 300.
-        Dim window_center_x As Integer = ((Me.Width - window_wsettings.Width) / 2) + Me.Location.X
-        Dim window_center_y As Integer = ((Me.Height - window_wsettings.Height) / 2) + Me.Location.Y
+        Dim window_center_x As Integer = ((Me.Width - window_flash.Width) / 2) + Me.Location.X
+        Dim window_center_y As Integer = ((Me.Height - window_flash.Height) / 2) + Me.Location.Y
 
-        window_wsettings.Show(Me)
+        window_flash.Show(Me)
         ' The position is set after Show, once the dialog is displayed over this window.
-        window_wsettings.Location = New Point(window_center_x, window_center_y)
+        window_flash.Location = New Point(window_center_x, window_center_y)
     End Sub
 
     Private Sub ChangeXSplitFolderToolStripMenuItem_Click_1(sender As Object, e As EventArgs)
