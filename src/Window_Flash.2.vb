@@ -91,8 +91,8 @@ Partial Public Class window_flash
 
     ''' <summary>
     ''' Maps a field's display name to its two-letter code. "Commentator" and "Commentators" both
-    ''' give "co". Any other name is looked up in window_main.custom_list_r against the selected
-    ''' field. If no key matches, the input comes back unchanged.
+    ''' give "co". Any other name is looked up as a custom field name in window_main.custom_list_r.
+    ''' If no key matches, the input comes back unchanged.
     ''' </summary>
     Public Function cleanVal(val As String) As String
         Select Case val
@@ -164,7 +164,7 @@ Partial Public Class window_flash
                 val = "t8"
             Case Else
                 For Each __custom In window_main.custom_list_r
-                    If __custom.Key = flash_field.SelectedItem Then
+                    If __custom.Key = val Then
                         val = __custom.Value
                     End If
                 Next

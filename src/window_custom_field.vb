@@ -77,8 +77,8 @@ Public Class window_custom_field
                     Dim test As New XElement("field")
                     test.Add("")
                     My.Settings.internal_xml.Descendants("custom")(0).Add(test)
-                    ' The key becomes the element name, so it must be a valid XML name.
-                    My.Settings.internal_xml.Descendants("custom")(0).Elements.Last.Name = custom_key.Text
+                    ' The key goes in the name attribute, where loadCustom reads it.
+                    My.Settings.internal_xml.Descendants("custom")(0).Elements.Last.SetAttributeValue("name", custom_key.Text)
                     My.Settings.internal_xml.Descendants("custom")(0).Elements.Last.SetAttributeValue("long", custom_name.Text)
 
                     Me.Close()

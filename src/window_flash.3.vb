@@ -92,12 +92,12 @@ Partial Public Class window_flash
                     flash_mask_tl_x.Value = node.Elements("display")(0).Elements("mask")(0).Elements("tl-x")(0).Value
                     flash_mask_tl_y.Value = node.Elements("display")(0).Elements("mask")(0).Elements("tl-y")(0).Value
                     flash_mask_tr_x.Value = node.Elements("display")(0).Elements("mask")(0).Elements("tr-x")(0).Value
-                    flash_mask_tr_x.Value = node.Elements("display")(0).Elements("mask")(0).Elements("tr-y")(0).Value
+                    flash_mask_tr_y.Value = node.Elements("display")(0).Elements("mask")(0).Elements("tr-y")(0).Value
 
                     flash_mask_bl_x.Value = node.Elements("display")(0).Elements("mask")(0).Elements("bl-x")(0).Value
                     flash_mask_bl_y.Value = node.Elements("display")(0).Elements("mask")(0).Elements("bl-y")(0).Value
                     flash_mask_br_x.Value = node.Elements("display")(0).Elements("mask")(0).Elements("br-x")(0).Value
-                    flash_mask_br_x.Value = node.Elements("display")(0).Elements("mask")(0).Elements("br-y")(0).Value
+                    flash_mask_br_y.Value = node.Elements("display")(0).Elements("mask")(0).Elements("br-y")(0).Value
 
                     'effects
                     Dim found5 = False

@@ -43,9 +43,9 @@ Partial Public Class window_main
             overlay_field.SelectedIndex = index_pos - 1
             overlay_field.Items.RemoveAt(index_pos)
 
-            ' Custom setting elements are matched by their element name, which equals the list
-            ' entry text.
-            Dim custom_field_remove = From el In My.Settings.internal_settings.Elements("brivivel-settings")(0).Elements("fields")(0).Elements("custom")(0).Elements Where el.Name.LocalName = custom_focus
+            ' The scene's custom field elements are matched by their name attribute, which holds the
+            ' key.
+            Dim custom_field_remove = From el In My.Settings.internal_xml.Elements("norrolia")(0).Elements("fields")(0).Elements("custom")(0).Elements Where el.@name = custom_obj
 
             For Each el In custom_field_remove
                 el.Remove()

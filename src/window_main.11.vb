@@ -67,12 +67,11 @@ Partial Public Class window_main
         End Select
 
         Dim ele_img = From n As XElement In My.Settings.internal_xml.<norrolia>(0).<fields>(0).<main>(0).Elements
-                        Where n.@color IsNot Nothing
+                        Where n.@color IsNot Nothing And n.@player = player
 
         Dim img_equal = -1
 
-        ' Every element under main that has a color attribute receives the string, not the panel's
-        ' Color.
+        ' The player's own element under main receives the string, not the panel's Color.
         If ele_img.Count > 0 Then
             For Each target_ele In ele_img
                 target_ele.@color = set_color
@@ -228,10 +227,10 @@ Partial Public Class window_main
     Private Sub image_category_p1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles image_category_p1.SelectedIndexChanged
         image_p1.Items.Clear()
 
-        ' Matches top-level elements by their category attribute. The image children of every
+        ' Matches top-level elements by their name attribute. The image children of every
         ' matching element are then listed.
         Dim ele_cat = From n As XElement In My.Settings.internal_images.<brivivel-images>(0).Elements
-                        Where n.@category = image_category_p1.Text
+                        Where n.@name = image_category_p1.Text
 
         ' An empty category leaves the list empty and disabled.
         If ele_cat.Elements("image").Count > 0 Then
@@ -254,7 +253,7 @@ Partial Public Class window_main
         image_p2.Items.Clear()
 
         Dim ele_cat = From n As XElement In My.Settings.internal_images.<brivivel-images>(0).Elements
-                        Where n.@category = image_category_p2.Text
+                        Where n.@name = image_category_p2.Text
 
         If ele_cat.Elements("image").Count > 0 Then
             image_p2.Enabled = True

@@ -256,7 +256,7 @@ Partial Public Class window_main
     End Sub
 
     Private Sub scan_music_Tick(sender As System.Object, e As System.EventArgs) Handles scan_music.Tick
-        Dim m1 = From ac As XElement In My.Settings.internal_xml.<norrolia>(0).<fields>(0).<main>(0).Elements Where ac.Name = "music_title" Select ac
+        Dim m1 = From ac As XElement In My.Settings.internal_xml.<norrolia>(0).<fields>(0).<main>(0).Elements Where ac.@name = "mu" Select ac
 
         For Each field As XElement In m1
             ' Saves only when the held title differs from the value derived from the stored
@@ -294,7 +294,7 @@ Partial Public Class window_main
         End If
     End Sub
 
-    Private Sub LoadNamesFromGetjohnscomToolStripMenuItem_Click(sender As Object, e As System.EventArgs) Handles LoadNamesFromGetjohnscomToolStripMenuItem.Click
+    Private Sub LoadNamesFromGetjohnscomToolStripMenuItem_Click(sender As Object, e As System.EventArgs) Handles LoadNamesFromZalmetracomToolStripMenuItem.Click
         ' Old names are removed before the reachability check, so an unreachable host leaves the
         ' list empty.
         My.Settings.internal_settings.<brivivel-settings>(0).<autocomplete>(0).<names>(0).RemoveNodes()
@@ -321,7 +321,7 @@ Partial Public Class window_main
         End If
     End Sub
 
-    Private Sub field_tk_TextChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub field_tk_TextChanged(sender As System.Object, e As System.EventArgs) Handles field_tk.TextChanged
         ' Only the exact full text acts. Clearing the field raises this event again with empty
         ' text, which matches neither branch.
         If field_tk.Text = "2cool" Then

@@ -11,21 +11,21 @@ Partial Public Class window_main
                 New XElement("id", ""), _
                 New XElement("fields", _
                     New XElement("main", _
-                        New XElement("field", New XAttribute("name", "to")), _
-                        New XElement("field", New XAttribute("savetofile", "true"), New XAttribute("name", "ev")), _
-                        New XElement("field", New XAttribute("savetofile", "true"), New XAttribute("name", "ma")), _
-                        New XElement("field", New XAttribute("savetofile", "true"), New XAttribute("name", "an")), _
-                        New XElement("field", New XAttribute("savetofile", "true"), New XAttribute("name", "mu")), _
-                        New XElement("field", New XAttribute("savetofile", "true"), New XAttribute("name", "p1"), New XAttribute("color", "0")), _
-                        New XElement("field", New XAttribute("savetofile", "true"), New XAttribute("name", "p2"), New XAttribute("color", "0")), _
-                        New XElement("field", New XAttribute("savetofile", "true"), New XAttribute("name", "s1"), "0"), _
-                        New XElement("field", New XAttribute("savetofile", "true"), New XAttribute("name", "s2"), "0"), _
-                        New XElement("field", New XAttribute("savetofile", "true"), New XAttribute("name", "cam1")), _
-                        New XElement("field", New XAttribute("savetofile", "true"), New XAttribute("name", "cam2")), _
-                        New XElement("field", New XAttribute("savetofile", "true"), New XAttribute("name", "co1")), _
-                        New XElement("field", New XAttribute("savetofile", "true"), New XAttribute("name", "co2")), _
-                        New XElement("field", New XAttribute("savetofile", "true"), New XAttribute("name", "tw1")), _
-                        New XElement("field", New XAttribute("savetofile", "true"), New XAttribute("name", "tw2")) _
+                        New XElement("field", New XAttribute("name", "to"), New XAttribute("player", "0")), _
+                        New XElement("field", New XAttribute("savetofile", "true"), New XAttribute("name", "ev"), New XAttribute("player", "0")), _
+                        New XElement("field", New XAttribute("savetofile", "true"), New XAttribute("name", "ma"), New XAttribute("player", "0")), _
+                        New XElement("field", New XAttribute("savetofile", "true"), New XAttribute("name", "an"), New XAttribute("player", "0")), _
+                        New XElement("field", New XAttribute("savetofile", "true"), New XAttribute("name", "mu"), New XAttribute("player", "0")), _
+                        New XElement("field", New XAttribute("savetofile", "true"), New XAttribute("name", "p1"), New XAttribute("player", "1"), New XAttribute("color", "0")), _
+                        New XElement("field", New XAttribute("savetofile", "true"), New XAttribute("name", "p2"), New XAttribute("player", "2"), New XAttribute("color", "0")), _
+                        New XElement("field", New XAttribute("savetofile", "true"), New XAttribute("name", "s1"), New XAttribute("player", "0"), "0"), _
+                        New XElement("field", New XAttribute("savetofile", "true"), New XAttribute("name", "s2"), New XAttribute("player", "0"), "0"), _
+                        New XElement("field", New XAttribute("savetofile", "true"), New XAttribute("name", "cam1"), New XAttribute("player", "0")), _
+                        New XElement("field", New XAttribute("savetofile", "true"), New XAttribute("name", "cam2"), New XAttribute("player", "0")), _
+                        New XElement("field", New XAttribute("savetofile", "true"), New XAttribute("name", "co1"), New XAttribute("player", "0")), _
+                        New XElement("field", New XAttribute("savetofile", "true"), New XAttribute("name", "co2"), New XAttribute("player", "0")), _
+                        New XElement("field", New XAttribute("savetofile", "true"), New XAttribute("name", "tw1"), New XAttribute("player", "0")), _
+                        New XElement("field", New XAttribute("savetofile", "true"), New XAttribute("name", "tw2"), New XAttribute("player", "0")) _
                     ), _
                     New XElement("custom", New XAttribute("sel1", "txt1"), New XAttribute("sel2", "txt2"), _
                         New XElement("field", New XAttribute("savetofile", "true"), New XAttribute("name", "txt1"), New XAttribute("long", "Text #1")), _
@@ -62,7 +62,9 @@ Partial Public Class window_main
                     New XElement("tw2"), _
                     New XElement("txt1"), _
                     New XElement("txt2") _
-                ) _
+                ), _
+                New XElement("scenes", New XElement("scene", New XAttribute("name", "_global"))), _
+                New XElement("settings", New XElement("fonts", New XElement("font", "Arial"))) _
             ) _
         )
         Dim stemp_id As String = "ABCDEFGHIJKLMNOPQRSTUVWXYZ0123456789"

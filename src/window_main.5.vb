@@ -118,7 +118,7 @@ Partial Public Class window_main
         'set custom selected
         Dim fields_m1 = _
             From field_misc_m1 In My.Settings.internal_xml.<norrolia>(0).<fields>(0).<custom>(0).Elements
-            Where field_misc_m1.@name = "m1"
+            Where field_misc_m1.@name = field_misc_m1.Parent.@sel1
             Select (field_misc_m1)
 
         Try
@@ -143,7 +143,7 @@ Partial Public Class window_main
 
         Dim fields_m2 = _
             From field_misc_m2 In My.Settings.internal_xml.<norrolia>(0).<fields>(0).<custom>(0).Elements
-            Where field_misc_m2.@name = "m2"
+            Where field_misc_m2.@name = field_misc_m2.Parent.@sel2
             Select (field_misc_m2)
 
         Try

@@ -35,9 +35,9 @@ Partial Public Class window_main
         If Regex.IsMatch(input, "%[A-Za-z0-9]{1,3}%") Then
             Dim ms As MatchCollection = Regex.Matches(input, "%[A-Za-z0-9]{1,3}%")
             For Each m In ms
-                ' Tokens of one to three letters or digits are looked up by the fields' n
+                ' Tokens of one to three letters or digits are looked up by the fields' name
                 ' attribute; a token with no matching field stays in the text unchanged.
-                Dim qrys = From node In My.Settings.internal_xml.<norrolia>(0).<fields>(0).Descendants Where node.@n = m.ToString.Replace("%", "") Select node
+                Dim qrys = From node In My.Settings.internal_xml.<norrolia>(0).<fields>(0).Descendants Where node.@name = m.ToString.Replace("%", "") Select node
                 For Each qry In qrys
                     input = input.Replace(m.ToString, qry.Value)
                 Next

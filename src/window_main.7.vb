@@ -64,7 +64,7 @@ Partial Public Class window_main
                 My.Settings.internal_xml.<norrolia>(0).<characters>(0).<player-1>(0).<output>(0).Add(getImage(1))
                 ' This reads the path from the element added just above, so the Add must come
                 ' first.
-                Dim ppath As String = path_images & "\" & My.Settings.internal_xml.<norrolia>(0).<characters>(0).<player-1>(0).<output>(0).<image>(0).<path>(0).Value
+                Dim ppath As String = (path_images & "\" & My.Settings.internal_xml.<norrolia>(0).<characters>(0).<player-1>(0).<output>(0).<image>(0).<path>(0).Value).Replace("\"c, IO.Path.DirectorySeparatorChar)
                 tip_instant.SetToolTip(panel_color_p1, ppath)
                 My.Settings.internal_xml.<norrolia>(0).<characters>(0).<player-1>(0).<output>(0).<image>(0).Add(New XElement("base64", ImageToBase64(System.Drawing.Image.FromFile(ppath), Imaging.ImageFormat.Png)))
                 Dim ppb As XElement = getImage(1)
@@ -92,7 +92,7 @@ Partial Public Class window_main
                 ' This replaces the whole player-1 element, so category and selection are also
                 ' reset to _None. The path read next is then none.png from the template.
                 My.Settings.internal_xml.<norrolia>(0).<characters>(0).<player-1>(0).ReplaceWith(character_none_p1)
-                Dim ppath As String = path_images & "\" & My.Settings.internal_xml.<norrolia>(0).<characters>(0).<player-1>(0).<output>(0).<image>(0).<path>(0).Value
+                Dim ppath As String = (path_images & "\" & My.Settings.internal_xml.<norrolia>(0).<characters>(0).<player-1>(0).<output>(0).<image>(0).<path>(0).Value).Replace("\"c, IO.Path.DirectorySeparatorChar)
                 tip_instant.SetToolTip(panel_color_p1, ppath)
                 My.Settings.internal_xml.<norrolia>(0).<characters>(0).<player-1>(0).<output>(0).<image>(0).Add(New XElement("base64", ImageToBase64(System.Drawing.Image.FromFile(ppath), Imaging.ImageFormat.Png)))
                 Dim ppb As XElement = getImage(1)
@@ -115,7 +115,7 @@ Partial Public Class window_main
             If image_p2.SelectedIndex > 0 Then
                 My.Settings.internal_xml.<norrolia>(0).<characters>(0).<player-2>(0).<selection>(0).Value = image_p2.SelectedItem
                 My.Settings.internal_xml.<norrolia>(0).<characters>(0).<player-2>(0).<output>(0).Add(getImage(2))
-                Dim ppath As String = path_images & "\" & My.Settings.internal_xml.<norrolia>(0).<characters>(0).<player-2>(0).<output>(0).<image>(0).<path>(0).Value
+                Dim ppath As String = (path_images & "\" & My.Settings.internal_xml.<norrolia>(0).<characters>(0).<player-2>(0).<output>(0).<image>(0).<path>(0).Value).Replace("\"c, IO.Path.DirectorySeparatorChar)
                 tip_instant.SetToolTip(panel_color_p2, ppath)
                 My.Settings.internal_xml.<norrolia>(0).<characters>(0).<player-2>(0).<output>(0).<image>(0).Add(New XElement("base64", ImageToBase64(System.Drawing.Image.FromFile(ppath), Imaging.ImageFormat.Png)))
                 Dim ppb As XElement = getImage(2)
@@ -140,7 +140,7 @@ Partial Public Class window_main
                 ' The template is built fresh on each call, so every reset starts from the same
                 ' blank values.
                 My.Settings.internal_xml.<norrolia>(0).<characters>(0).<player-2>(0).ReplaceWith(character_none_p2)
-                Dim ppath As String = path_images & "\" & My.Settings.internal_xml.<norrolia>(0).<characters>(0).<player-2>(0).<output>(0).<image>(0).<path>(0).Value
+                Dim ppath As String = (path_images & "\" & My.Settings.internal_xml.<norrolia>(0).<characters>(0).<player-2>(0).<output>(0).<image>(0).<path>(0).Value).Replace("\"c, IO.Path.DirectorySeparatorChar)
                 tip_instant.SetToolTip(panel_color_p2, ppath)
                 My.Settings.internal_xml.<norrolia>(0).<characters>(0).<player-2>(0).<output>(0).<image>(0).Add(New XElement("base64", ImageToBase64(System.Drawing.Image.FromFile(ppath), Imaging.ImageFormat.Png)))
                 Dim ppb As XElement = getImage(1)

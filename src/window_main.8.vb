@@ -14,9 +14,9 @@ Partial Public Class window_main
             ' "s2".
             If ctrl.GetType() = ctrlType And ctrl.Name.IndexOf("field_") = 0 And ctrl.Name.Replace("field_", "").IndexOf("misc") <> 0 Then
                 Dim conName As String = ctrl.Name.Replace("field_", "")
-                ' Every element named conName anywhere under fields gets the text, not just the
+                ' Every element whose name attribute is conName anywhere under fields gets the text, not just the
                 ' first one found.
-                Dim foundFields = From node In My.Settings.internal_xml.Elements("norrolia").ElementAtOrDefault(0).Elements("fields").ElementAtOrDefault(0).Descendants() Where node.Name = conName Select node
+                Dim foundFields = From node In My.Settings.internal_xml.Elements("norrolia").ElementAtOrDefault(0).Elements("fields").ElementAtOrDefault(0).Descendants() Where node.@name = conName Select node
                 If foundFields.Count > 0 Then
                     For Each node In foundFields
                         node.Value = ctrl.Text
@@ -174,17 +174,16 @@ Partial Public Class window_main
                 End If
 
                 status_progress.Visible = False
+
+                status_message.Text = "Saved!"
+                ' This keeps the last "\" segment, so "C:\m\a.xml" gives "a.xml".
+                Dim spl As Integer = path_open.Split("\").Length
+                filename = path_open.Split("\")(spl - 1)
+                status_file.Text = filename
+                addHistory(path_open)
+                status_message.Visible = True
+                clear_save.Enabled = True
             End If
-
-
-            status_message.Text = "Saved!"
-            ' This keeps the last "\" segment, so "C:\m\a.xml" gives "a.xml".
-            Dim spl As Integer = path_open.Split("\").Length
-            filename = path_open.Split("\")(spl - 1)
-            status_file.Text = filename
-            addHistory(path_open)
-            status_message.Visible = True
-            clear_save.Enabled = True
             status_progress.Value = 0
             status_progress.Visible = False
             saving = False
@@ -308,7 +307,7 @@ Partial Public Class window_main
         ' field_misc boxes are skipped by updateInternal, so this handler is where their text
         ' reaches the XML, and only when valid_custom_1 is truthy.
         If valid_custom_1 Then
-            Dim CustomFound = From node In My.Settings.internal_xml.Elements("norrolia").ElementAtOrDefault(0).Elements("fields").ElementAtOrDefault(0).Elements("custom").ElementAtOrDefault(0).Elements() Where node.Name = "custom_field_margin_x" Select node
+            Dim CustomFound = From node In My.Settings.internal_xml.Elements("norrolia").ElementAtOrDefault(0).Elements("fields").ElementAtOrDefault(0).Elements("custom").ElementAtOrDefault(0).Elements() Where node.@name = custom_list_r(field_misc_1_select.SelectedItem) Select node
             For Each node In CustomFound
                 node.SetValue(field_misc_1.Text)
             Next
@@ -318,7 +317,7 @@ Partial Public Class window_main
     Private Sub field_misc_2_TextChanged(sender As Object, e As EventArgs) Handles field_misc_2.TextChanged
 
         If valid_custom_2 Then
-            Dim CustomFound = From node In My.Settings.internal_xml.Elements("norrolia").ElementAtOrDefault(0).Elements("fields").ElementAtOrDefault(0).Elements("custom").ElementAtOrDefault(0).Elements() Where node.Name = "custom_field_margin_y" Select node
+            Dim CustomFound = From node In My.Settings.internal_xml.Elements("norrolia").ElementAtOrDefault(0).Elements("fields").ElementAtOrDefault(0).Elements("custom").ElementAtOrDefault(0).Elements() Where node.@name = custom_list_r(field_misc_2_select.SelectedItem) Select node
             For Each node In CustomFound
                 node.SetValue(field_misc_2.Text)
             Next

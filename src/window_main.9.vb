@@ -122,12 +122,13 @@ Partial Public Class window_main
                     .Elements("fields")(0) _
                     .Elements("custom")(0) _
                     .Elements _
+                    Where each_element.@name = custom_list_r(field_misc_1_select.SelectedItem)
                     Select each_element
 
                 If custom_list_filter.Count > 0 Then
                     valid_custom_1 = True
-                    ' Each pass overwrites the text, so the field ends up with the value of the
-                    ' last child of custom. With no children the field is emptied and disabled.
+                    ' The field shows the chosen custom field's value. With no such field it is
+                    ' emptied and disabled.
                     For Each element In custom_list_filter
                         field_misc_1.Text = element.Value
                         field_misc_1.Enabled = True
@@ -165,6 +166,7 @@ Partial Public Class window_main
                     .Elements("fields")(0) _
                     .Elements("custom")(0) _
                     .Elements _
+                    Where each_element.@name = custom_list_r(field_misc_2_select.SelectedItem)
                     Select each_element
 
                 If custom_list_filter.Count > 0 Then
