@@ -46,7 +46,8 @@ Namespace My
         End Property
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
-         Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.SettingsSerializeAsAttribute(Global.System.Configuration.SettingsSerializeAs.[String])>  _
         Public Property internal_xml() As Global.System.Xml.Linq.XDocument
             Get
                 Return CType(Me("internal_xml"),Global.System.Xml.Linq.XDocument)
@@ -212,7 +213,8 @@ Namespace My
         End Property
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
-         Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.SettingsSerializeAsAttribute(Global.System.Configuration.SettingsSerializeAs.[String])>  _
         Public Property internal_settings() As Global.System.Xml.Linq.XDocument
             Get
                 Return CType(Me("internal_settings"),Global.System.Xml.Linq.XDocument)
@@ -258,7 +260,8 @@ Namespace My
         End Property
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
-         Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.SettingsSerializeAsAttribute(Global.System.Configuration.SettingsSerializeAs.[String])>  _
         Public Property internal_images() As Global.System.Xml.Linq.XDocument
             Get
                 Return CType(Me("internal_images"),Global.System.Xml.Linq.XDocument)

@@ -1,0 +1,78 @@
+Imports System.Threading
+Imports System.Windows.Forms
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Runs the program's forms on one UI thread with a message loop, as the program does, and answers
+''' the dialogs they open: message boxes (their texts are kept in Messages) and file dialogs (the
+''' next name in FileName is typed in).
+''' </summary>
+Public Module Ui
+
+    Public Messages As New List(Of String)
+    Public Answer As DialogResult = DialogResult.OK
+    Public FileName As String = ""
+    Dim invoker As Control
+    Dim closer As System.Threading.Timer
+
+    Private Sub start()
+        If invoker IsNot Nothing Then Return
+        Dim ready As New ManualResetEvent(False)
+        Dim thread As New Thread(Sub()
+                                     invoker = New Control()
+                                     invoker.CreateControl()
+                                     ready.Set()
+                                     Application.Run()
+                                 End Sub)
+        thread.SetApartmentState(ApartmentState.STA)
+        thread.IsBackground = True
+        thread.Start()
+        ready.WaitOne()
+        closer = New System.Threading.Timer(Sub() invoker.BeginInvoke(New Action(AddressOf answerDialogs)), Nothing, 200, 200)
+    End Sub
+
+    Private Sub answerDialogs()
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            If f.GetType().Name = "MessageBoxForm" Then
+                Messages.Add(CStr(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)))
+                f.DialogResult = Answer
+            ElseIf f.GetType().Name = "DialogForm" And f.Text <> "" Then
+                Dim controls = allControls(f)
+                controls.OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = FileName
+                Dim ok = controls.OfType(Of Button).First(Function(b) b.Text = If(Answer = DialogResult.OK, If(f.Text = "Open", "Open", "Save"), "Cancel"))
+                ok.PerformClick()
+            End If
+        Next
+    End Sub
+
+    Public Function allControls(parent As Control) As List(Of Control)
+        Dim found As New List(Of Control)
+        For Each child As Control In parent.Controls
+            found.Add(child)
+            found.AddRange(allControls(child))
+        Next
+        Return found
+    End Function
+
+    ''' <summary>Runs the action on the UI thread and waits for it.</summary>
+    Public Sub Run(action As Action)
+        start()
+        Dim failure As Exception = Nothing
+        invoker.Invoke(New Action(Sub()
+                                      Try
+                                          action()
+                                      Catch ex As Exception
+                                          failure = ex
+                                      End Try
+                                  End Sub))
+        If failure IsNot Nothing Then Throw New Exception("On the UI thread: " & failure.Message, failure)
+    End Sub
+
+    ''' <summary>Lets the UI thread's loop run (timers, queued work) for a while.</summary>
+    Public Sub Wait(milliseconds As Integer)
+        Thread.Sleep(milliseconds)
+        Run(Sub() Application.DoEvents())
+    End Sub
+
+End Module
