@@ -57,10 +57,10 @@ Partial Public Class window_main
         End If
         If My.Settings.internal_settings.Elements("brivivel-settings").ElementAtOrDefault(0).Elements("paths").ElementAtOrDefault(0).Elements("files").ElementAtOrDefault(0).@enabled = "true" Then
             ' The length check guards Substring(1, 2), which throws on shorter strings. A value
-            ' like "D:\obs" counts as a drive path; anything else is appended straight to path_app
-            ' with no separator added.
+            ' like "D:\obs" (or "/srv/obs" off Windows) counts as a full path; anything else is
+            ' appended straight to path_app with no separator added.
             If My.Settings.internal_settings.Elements("brivivel-settings").ElementAtOrDefault(0).Elements("paths").ElementAtOrDefault(0).Elements("files").ElementAtOrDefault(0).Value.Length >= 3 Then
-                If My.Settings.internal_settings.Elements("brivivel-settings").ElementAtOrDefault(0).Elements("paths").ElementAtOrDefault(0).Elements("files").ElementAtOrDefault(0).Value.Substring(1, 2) = ":\" Then
+                If My.Settings.internal_settings.Elements("brivivel-settings").ElementAtOrDefault(0).Elements("paths").ElementAtOrDefault(0).Elements("files").ElementAtOrDefault(0).Value.Substring(1, 2) = ":\" Or My.Settings.internal_settings.Elements("brivivel-settings").ElementAtOrDefault(0).Elements("paths").ElementAtOrDefault(0).Elements("files").ElementAtOrDefault(0).Value.StartsWith("/") Then
                     path_obs = My.Settings.internal_settings.Elements("brivivel-settings").ElementAtOrDefault(0).Elements("paths").ElementAtOrDefault(0).Elements("files").ElementAtOrDefault(0).Value
                 Else
                     path_obs = path_app & My.Settings.internal_settings.Elements("brivivel-settings").ElementAtOrDefault(0).Elements("paths").ElementAtOrDefault(0).Elements("files").ElementAtOrDefault(0).Value

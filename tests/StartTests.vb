@@ -1,4 +1,5 @@
 Imports System.IO
+Imports System.Windows.Forms
 Imports NorroLia.My
 
 ''' <summary>Starts the main window as My.Application does, on the UI thread.</summary>
@@ -17,6 +18,7 @@ Public Module Program
             File.Delete(Path.Combine(Folder, "apimages.xml"))
         End If
         Ui.Messages.Clear()
+        Ui.Answer = DialogResult.OK
         Dim main As NorroLia.window_main = Nothing
         Ui.Run(Sub()
                    If MyProject.Forms.m_window_main IsNot Nothing Then MyProject.Forms.window_main.Close()

@@ -66,7 +66,12 @@ Public Module Ui
                                           failure = ex
                                       End Try
                                   End Sub))
-        If failure IsNot Nothing Then Throw New Exception("On the UI thread: " & failure.Message, failure)
+        If failure IsNot Nothing Then Throw New Exception("On the UI thread: " & failure.ToString, failure)
+    End Sub
+
+    ''' <summary>Raises an event the way the control's message handling does, through its On... method.</summary>
+    Public Sub Raise(target As Object, method As String, args As EventArgs)
+        target.GetType().GetMethod(method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(target, {args})
     End Sub
 
     ''' <summary>Lets the UI thread's loop run (timers, queued work) for a while.</summary>
