@@ -107,7 +107,7 @@ Partial Public Class window_main
         player_color_custom.Text = player_color_custom.Text.Replace("#", "")
 
         Try
-            color_output.BackColor = ConvertToRbg(player_color_custom.Text)
+            color_output.BackColor = ColorTranslator.FromHtml("#" & player_color_custom.Text)
 
             ' Key code 13 is Enter. Other keys only update the preview swatch.
             If e.KeyCode = 13 Then

@@ -22,7 +22,7 @@ Public Class FileTests
         If Directory.Exists(outputs) Then Directory.Delete(outputs, True)
         Dim overlay_output = Path.Combine(Program.Folder, "html5", "overlays", "brivivel-output.xml")
         File.Delete(overlay_output)
-        Ui.FileName = scene
+        Ui.Typed = scene
         Ui.Run(Sub()
                    settings.<paths>.<files>(0).@enabled = "true"
                    settings.<paths>.<files>(0).Value = outputs
@@ -64,7 +64,7 @@ Public Class FileTests
     Public Sub SaveAs_New_Open_BringsTheSceneBack()
         Dim main = Program.Start()
         Dim scene = newPath("open-test.brivivel")
-        Ui.FileName = scene
+        Ui.Typed = scene
         Ui.Run(Sub()
                    main.field_to.Text = "Genesis"
                    main.field_s2.Text = "2"
@@ -86,7 +86,7 @@ Public Class FileTests
         Dim main = Program.Start()
         Dim other = newPath("other.brivivel")
         File.WriteAllText(other, content)
-        Ui.FileName = other
+        Ui.Typed = other
         Ui.Run(Sub()
                    main.field_to.Text = "Kept"
                    main.file_open.PerformClick()
@@ -105,7 +105,7 @@ Public Class FileTests
         Ui.Run(Sub()
                    settings.<recent>(0).@max = "2"
                    For Each scene In {first, gone, last}
-                       Ui.FileName = scene
+                       Ui.Typed = scene
                        main.field_to.Text = Path.GetFileName(scene)
                        main.file_save_as.PerformClick()
                    Next
@@ -132,7 +132,7 @@ Public Class FileTests
     Public Sub Start_WithLoadModeZero_ReopensTheNewestRecentFile_OrANewSceneWhenItIsGone()
         Dim main = Program.Start()
         Dim scene = newPath("reopen.brivivel")
-        Ui.FileName = scene
+        Ui.Typed = scene
         Ui.Run(Sub()
                    main.field_ma.Text = "Grand Finals"
                    main.file_save.PerformClick()

@@ -5,14 +5,14 @@ Imports System.Windows.Forms
 
 ''' <summary>
 ''' Runs the program's forms on one UI thread with a message loop, as the program does, and answers
-''' the dialogs they open: message boxes (their texts are kept in Messages) and file dialogs (the
-''' next name in FileName is typed in).
+''' the dialogs they open with Answer: message boxes (their texts are kept in Messages), colour
+''' dialogs, and file dialogs and input boxes (Typed is typed in).
 ''' </summary>
 Public Module Ui
 
     Public Messages As New List(Of String)
     Public Answer As DialogResult = DialogResult.OK
-    Public FileName As String = ""
+    Public Typed As String = ""
     Dim invoker As Control
     Dim closer As System.Threading.Timer
 
@@ -37,11 +37,13 @@ Public Module Ui
             If f.GetType().Name = "MessageBoxForm" Then
                 Messages.Add(CStr(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)))
                 f.DialogResult = Answer
-            ElseIf f.GetType().Name = "DialogForm" And f.Text <> "" Then
+            ElseIf f.GetType().Name = "DialogForm" Or f.GetType() Is GetType(Form) Then
                 Dim controls = allControls(f)
-                controls.OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = FileName
-                Dim ok = controls.OfType(Of Button).First(Function(b) b.Text = If(Answer = DialogResult.OK, If(f.Text = "Open", "Open", "Save"), "Cancel"))
-                ok.PerformClick()
+                Dim ok = If(f.Text = "Open", "Open", If(f.Text = "Save As", "Save", "OK"))
+                Dim name_box = controls.OfType(Of ComboBox).FirstOrDefault(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown)
+                If name_box IsNot Nothing Then name_box.Text = Typed
+                If f.GetType() Is GetType(Form) Then controls.OfType(Of TextBox).First().Text = Typed
+                controls.OfType(Of Button).First(Function(b) b.Text = If(Answer = DialogResult.OK, ok, "Cancel")).PerformClick()
             End If
         Next
     End Sub
