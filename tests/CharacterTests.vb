@@ -1,0 +1,37 @@
+Imports System.IO
+Imports NorroLia.My
+
+Public Class CharacterTests
+
+    <Fact>
+    Public Sub ChoosingAnImage_ShowsIt_StoresItWithBase64_KeepsItOnReload_AndNoneEmptiesIt()
+        Dim main = Program.Start()
+        Ui.Typed = Path.Combine(Program.Folder, "character-test.brivivel")
+        Dim player_1 = Function() MySettings.Default.internal_xml.<norrolia>.<characters>.<player-1>(0)
+        Ui.Run(Sub()
+                   Assert.Equal({"_None", "Melee"}, main.image_category_p1.Items.Cast(Of String))
+                   main.image_category_p1.SelectedItem = "Melee"
+                   Assert.Equal("_None", main.image_p1.Items(0))
+                   Assert.Contains("Fox", main.image_p1.Items.Cast(Of String))
+                   main.image_p1.SelectedItem = "Fox"
+                   Assert.Equal("Melee", player_1().<category>.Value)
+                   Assert.Equal("Fox", player_1().<selection>.Value)
+                   Assert.NotEmpty(player_1().<output>.<image>.<base64>.Value)
+                   Assert.Equal(16, main.show_image_p1.Image.Width)
+
+                   main.file_reload.PerformClick()
+                   Assert.Equal("Fox", main.image_p1.SelectedItem)
+                   main.file_save.PerformClick()
+               End Sub)
+        Dim output = XDocument.Load(Path.Combine(Program.Folder, "html5", "overlays", "brivivel-output.xml"))
+        Assert.Equal("Fox", output.<norrolia>.<characters>.<player-1>.<output>.<image>.@name)
+        Assert.NotEmpty(output.<norrolia>.<characters>.<player-1>.<output>.<image>.<base64>.Value)
+        Ui.Run(Sub()
+                   main.image_p1.SelectedItem = "_None"
+                   Assert.Equal("_None", player_1().<category>.Value)
+                   Assert.Equal("_None", player_1().<selection>.Value)
+                   Assert.False(main.show_image_p1.Visible)
+               End Sub)
+    End Sub
+
+End Class
