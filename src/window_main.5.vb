@@ -85,8 +85,6 @@ Partial Public Class window_main
             field_misc_1_select.SelectedIndex = 0
             field_misc_2_select.SelectedIndex = 0
 
-            ' The selectors' handlers wait while the lists are emptied and filled again.
-            loaded_custom = False
             ' The loop bound is read once at the start, so always removing index 0 empties the
             ' whole list. This relies on the second list holding at least as many items as the
             ' first, which holds while both are filled together below.

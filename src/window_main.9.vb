@@ -97,8 +97,8 @@ Partial Public Class window_main
         ' Nothing happens until loaded_custom is true (an unset value converts to False), so
         ' filling the selectors during load writes no sel1 and leaves the fields alone.
         If CBool(loaded_custom) Then
-            If field_misc_1_select.SelectedIndex = 0 Then
-                'the default option aka "default" is selected
+            If field_misc_1_select.SelectedIndex <= 0 Then
+                'the default option aka "default" is selected, or none (the chosen field was removed)
                 valid_custom_1 = False
                 field_misc_1.Text = ""
                 field_misc_1.Enabled = False
@@ -144,8 +144,8 @@ Partial Public Class window_main
 
     Private Sub field_misc_2_select_SelectedIndexChanged(sender As Object, e As EventArgs) Handles field_misc_2_select.SelectedIndexChanged
         If CBool(loaded_custom) Then
-            If field_misc_2_select.SelectedIndex = 0 Then
-                'the default option aka "default" is selected
+            If field_misc_2_select.SelectedIndex <= 0 Then
+                'the default option aka "default" is selected, or none (the chosen field was removed)
                 valid_custom_2 = False
                 field_misc_2.Text = ""
                 field_misc_2.Enabled = False
