@@ -74,6 +74,7 @@ Partial Public Class window_flash
             flash_field.SelectedIndex = 0
         End If
         loadXMLWindow()
+        flash_tabs.SelectedIndex = My.Settings.flash_tab_last
         first_load = False
     End Sub
 
