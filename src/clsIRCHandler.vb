@@ -49,7 +49,8 @@ Public Class clsIRCHandler
         Try
             Dim lines As New StreamReader(CType(source, Stream), Encoding.UTF8)
             Dim line As String = lines.ReadLine()
-            While line IsNot Nothing
+            ' A disconnected client hands on no more lines.
+            While line IsNot Nothing AndAlso Connected
                 ' The server drops clients that leave its PING unanswered.
                 If line.StartsWith("PING ") Then SendData(StringToBytes("PONG " & line.Substring(5) & vbCrLf))
                 Dim bytes = StringToBytes(line & vbCrLf)

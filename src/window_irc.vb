@@ -28,6 +28,8 @@ Public Class window_irc
             e.Cancel = True
             If MsgBox("Do you want to close the IRC connection?", MsgBoxStyle.OkCancel) = MsgBoxResult.Ok Then
                 close_window = True
+                ' Mono closes the form without raising this event again, so the Else branch may not run.
+                clsIRC.Disconnect()
                 Close()
             End If
         Else
