@@ -169,6 +169,8 @@ Partial Public Class window_main
     End Function
 
     Private Sub mainStartup(sender As Object, e As System.EventArgs) Handles MyBase.Load
+        ' Mono raises Load again when the window's handle is made anew (ShowInTaskbar); it starts once.
+        If loaded_once Then Exit Sub
         Me.Icon = My.Resources.brivivel_wing
         tray_icon.Icon = My.Resources.brivivel_wing_flat_red
 

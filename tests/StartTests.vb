@@ -48,6 +48,16 @@ Public Class StartTests
         Assert.True(File.Exists(Path.Combine(Program.Folder, "apimages.xml")))
     End Sub
 
+    <Fact>
+    Public Sub EveryForm_CanBeMade()
+        Ui.Run(Sub()
+                   For Each form As Form In {New NorroLia.window_file_manager, New NorroLia.window_scenes, New NorroLia.window_basic_help,
+                                             New NorroLia.window_about, New NorroLia.window_custom_field, New NorroLia.window_irc, New NorroLia.window_flash}
+                       form.Dispose()
+                   Next
+               End Sub)
+    End Sub
+
     <Theory>
     <InlineData("<brivivel-settings version=""1.5.3""><load mode=""2""/></brivivel-settings>", "[1.5 -> 1.6]")>
     <InlineData("<brivivel-settings><load mode=""2""/></brivivel-settings>", "No version number found")>

@@ -44,6 +44,9 @@ Public Module Ui
                 If name_box IsNot Nothing Then name_box.Text = Typed
                 If f.GetType() Is GetType(Form) Then controls.OfType(Of TextBox).First().Text = Typed
                 controls.OfType(Of Button).First(Function(b) b.Text = If(Answer = DialogResult.OK, ok, "Cancel")).PerformClick()
+            ElseIf f.GetType().Name = "ThreadExceptionDialog" Then
+                Messages.Add("Unhandled: " & String.Join(" ", allControls(f).Select(Function(c) c.Text)))
+                f.DialogResult = DialogResult.Cancel
             End If
         Next
     End Sub
