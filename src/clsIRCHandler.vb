@@ -1,5 +1,4 @@
 Imports System.IO
-Imports System.Net.Security
 Imports System.Net.Sockets
 Imports System.Text
 Imports System.Threading
@@ -17,7 +16,6 @@ Public Class clsIRCHandler
 
     Dim client As TcpClient
     Dim stream As Stream
-    Dim reader As Thread
 
     Public ReadOnly Property Connected As Boolean
         Get
@@ -26,21 +24,15 @@ Public Class clsIRCHandler
     End Property
 
     ''' <summary>
-    ''' Opens the connection and raises onConnected on the caller's thread. With a nick given, the
-    ''' login is sent at once.
+    ''' Opens a plain connection and raises onConnected on the caller's thread, whose handler logs
+    ''' in. window_irc, the only caller, passes no SSL, password or nick here.
     ''' </summary>
     Public Function Connect(ByVal host As String, ByVal port As Integer, ByVal use_ssl As Boolean, ByVal password As String, ByVal nick As String) As Boolean
         client = New TcpClient(host, port)
         stream = client.GetStream()
-        If use_ssl Then
-            Dim ssl As New SslStream(stream)
-            ssl.AuthenticateAsClient(host)
-            stream = ssl
-        End If
-        reader = New Thread(AddressOf readLines)
+        Dim reader As New Thread(AddressOf readLines)
         reader.IsBackground = True
         reader.Start(stream)
-        If nick <> "" Then Login(nick, password)
         RaiseEvent onConnected()
         Return True
     End Function
