@@ -14,8 +14,8 @@ Partial Public Class window_main
             ' "s2".
             If ctrl.GetType() = ctrlType And ctrl.Name.IndexOf("field_") = 0 And ctrl.Name.Replace("field_", "").IndexOf("misc") <> 0 Then
                 Dim conName As String = ctrl.Name.Replace("field_", "")
-                ' Every element whose name attribute is conName anywhere under fields gets the text, not just the
-                ' first one found.
+                ' Every element whose name attribute is conName anywhere under fields gets the text,
+                ' not just the first one found.
                 Dim foundFields = From node In My.Settings.internal_xml.Elements("norrolia").ElementAtOrDefault(0).Elements("fields").ElementAtOrDefault(0).Descendants() Where node.@name = conName Select node
                 If foundFields.Count > 0 Then
                     For Each node In foundFields
