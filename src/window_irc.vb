@@ -63,8 +63,8 @@ Public Class window_irc
                         clsIRCChannels.JoinChannel(sData)
                         Me.irc_display.AppendText("> JOIN " & sData & vbCrLf)
                     Case "Chat"
-                        clsIRC.SendData(clsIRC.StringToBytes("PRIVMSG " & clsIRC.current_channel & " " & sData & vbCrLf))
-                        Me.irc_display.AppendText("> PRIVMSG " & clsIRC.current_channel & " " & sData & vbCrLf)
+                        clsIRC.SendData(clsIRC.StringToBytes("PRIVMSG " & clsIRC.current_channel & " :" & sData & vbCrLf))
+                        Me.irc_display.AppendText("> PRIVMSG " & clsIRC.current_channel & " :" & sData & vbCrLf)
                     Case "Whisper"
                         clsIRC.SendData(clsIRC.StringToBytes("PRIVMSG " & clsIRC.current_channel & " :/w " & sData & vbCrLf))
                         Me.irc_display.AppendText("> PRIVMSG " & clsIRC.current_channel & " :/w " & sData & vbCrLf)
@@ -142,14 +142,16 @@ Public Class window_irc
     End Function
 
     Public Function brivivelIRC(ByVal command As String)
-
+        ' The line arrives on the reader thread, so the commands are run on the UI thread.
+        Dim reply = clsIRCParser.parseIncomingReply(command)
+        If reply(1) = "PRIVMSG" And reply(3).StartsWith("!brivivel") Then Me.Invoke(Sub() parseIRCCommand(reply(3)))
         Return True
     End Function
 
     Private Sub ircClient_onConnected() Handles clsIRC.onConnected
         ' Each capability request is echoed with "> " before it is sent, so the log shows outgoing
         ' lines.
-        clsIRC.Login("samplenick", "YOUR_OAUTH_TOKEN")
+        clsIRC.Login(My.Settings.internal_settings.<brivivel-settings>(0).<irc>(0).<user>(0).Value, My.Settings.internal_settings.<brivivel-settings>(0).<irc>(0).<oauth>(0).Value)
         irc_display.AppendText("> CAP REQ :twitch.tv/membership" & vbCrLf)
         clsIRC.SendData(clsIRC.StringToBytes("CAP REQ :twitch.tv/membership" & vbCrLf))
         irc_display.AppendText("> CAP REQ :twitch.tv/commands" & vbCrLf)
@@ -177,7 +179,6 @@ Public Class window_irc
             Dim line As String = Replace(Replace(arrData(iX), vbLf, ""), vbCr, "")
 
             If Trim(line) <> "" Then
-                clsIRCParser.parseIncomingReply((arrData(iX)))
                 brivivelIRC((arrData(iX)))
                 Try
                     ' Appending goes through Invoke so the RichTextBox is only touched on the UI

@@ -1,3 +1,5 @@
+Imports System.IO
+Imports System.Net.Sockets
 Imports NorroLia.My
 Imports System.Windows.Forms
 
@@ -27,19 +29,35 @@ Public Class IrcMonitorTests
                    Assert.Contains("> Not connected to channel", irc.irc_display.Text)
                    Assert.Contains("!! Found 2 commands" & vbLf & "Found: [ab:x]" & vbLf & "Found: [cd:y]", irc.irc_display.Text.Replace(vbCr, ""))
 
+                   Dim irc_settings = MySettings.Default.internal_settings.<brivivel-settings>.<irc>(0)
+                   irc_settings.<user>.Value = "norrobot"
+                   irc_settings.<oauth>.Value = "oauth:x"
                    irc.irc_main_connect.PerformClick()
                End Sub)
+        ' A second client in the channel.
+        Dim peer As New TcpClient("irc.glados.tv", 6667) With {.ReceiveTimeout = 10000}
+        Dim writer As New StreamWriter(peer.GetStream()) With {.AutoFlush = True, .NewLine = vbCrLf}
+        Dim reader As New StreamReader(peer.GetStream())
+        Dim readUntil = Function(text As String)
+                            Dim line = reader.ReadLine()
+                            While Not line.Contains(text)
+                                line = reader.ReadLine()
+                            End While
+                            Return line
+                        End Function
+        writer.Write("PASS x" & vbCrLf & "NICK watcher" & vbCrLf & "USER watcher 0 * :watcher" & vbCrLf & "JOIN #brivivel" & vbCrLf)
+        readUntil(" 366 ")
         Ui.Wait(1500)
         Ui.Run(Sub()
                    Assert.True(irc.clsIRC.Connected)
                    Assert.Contains("> CAP REQ :twitch.tv/membership", irc.irc_display.Text)
-                   Assert.Contains(" 001 samplenick ", irc.irc_display.Text)
+                   Assert.Contains(" 001 norrobot ", irc.irc_display.Text)
                    irc.irc_command_select.SelectedItem = "Join"
                    send("#brivivel")
                    Assert.Equal("#brivivel", irc.irc_channel.Text)
                    Ui.Raise(irc.irc_chat_box, "OnKeyDown", New KeyEventArgs(Keys.Control Or Keys.Down))
                    send("hello all")
-                   Assert.Contains("> PRIVMSG #brivivel hello all", irc.irc_display.Text)
+                   Assert.Contains("> PRIVMSG #brivivel :hello all", irc.irc_display.Text)
                    Ui.Raise(irc.irc_chat_box, "OnKeyDown", New KeyEventArgs(Keys.Control Or Keys.Down))
                    send("bob hi")
                    Assert.Contains("> PRIVMSG #brivivel :/w bob hi", irc.irc_display.Text)
@@ -52,7 +70,12 @@ Public Class IrcMonitorTests
                End Sub)
         ' The server paces a client that sends several lines at once.
         Ui.Wait(4000)
+        Assert.EndsWith(" PRIVMSG #brivivel :hello all", readUntil(" PRIVMSG "))
+        writer.WriteLine("PRIVMSG #brivivel :!brivivel [p1:Ann] [s1:3]")
+        Ui.Wait(1500)
+        peer.Close()
         Ui.Run(Sub()
+                   Assert.Contains("!! Found 2 commands" & vbLf & "Found: [p1:Ann]" & vbLf & "Found: [s1:3]", irc.irc_display.Text.Replace(vbCr, ""))
                    Assert.Contains("JOIN :#brivivel", irc.irc_display.Text)
                    Assert.Contains("JOIN :#second", irc.irc_display.Text)
                    irc.Close()
