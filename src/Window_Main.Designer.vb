@@ -651,6 +651,7 @@ Partial Class window_main
         '
         resources.ApplyResources(Me.field_ma, "field_ma")
         Me.field_ma.AutoCompleteCustomSource.AddRange(New String() {resources.GetString("field_ma.AutoCompleteCustomSource"), resources.GetString("field_ma.AutoCompleteCustomSource1"), resources.GetString("field_ma.AutoCompleteCustomSource2"), resources.GetString("field_ma.AutoCompleteCustomSource3"), resources.GetString("field_ma.AutoCompleteCustomSource4"), resources.GetString("field_ma.AutoCompleteCustomSource5"), resources.GetString("field_ma.AutoCompleteCustomSource6")})
+        Me.field_ma.AutoCompleteMode = System.Windows.Forms.AutoCompleteMode.Suggest
         Me.field_ma.AutoCompleteSource = System.Windows.Forms.AutoCompleteSource.CustomSource
         Me.field_ma.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.field_ma.Name = "field_ma"

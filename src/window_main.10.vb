@@ -213,8 +213,7 @@ Partial Public Class window_main
             auto_rounds.Add(el)
         Next
 
-        field_p1.AutoCompleteCustomSource = auto_rounds
-        field_p2.AutoCompleteCustomSource = auto_rounds
+        field_ma.AutoCompleteCustomSource = auto_rounds
 
         For Each el In My.Settings.internal_settings.Elements("brivivel-settings")(0).Elements("autocomplete")(0).Elements("names")(0).Elements
             auto_players.Add(el)

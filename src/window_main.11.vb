@@ -101,9 +101,9 @@ Partial Public Class window_main
     Private Sub player_color_dark_Click(sender As Object, e As EventArgs) Handles player_color_dark.Click
         setPlayerColor(player_selection, "dark")
     End Sub
-    Private Sub player_color_custom_Click(sender As Object, e As KeyEventArgs) Handles player_color_custom.KeyUp
-        ' Runs on every key release, so the box always holds bare hex and the "#" is added only
-        ' when committing.
+    Private Sub player_color_custom_Click(sender As Object, e As KeyEventArgs) Handles player_color_custom.KeyUp, player_color_custom.KeyDown
+        ' Runs on every key press and release, so the box always holds bare hex and the "#" is
+        ' added only when committing.
         player_color_custom.Text = player_color_custom.Text.Replace("#", "")
 
         Try

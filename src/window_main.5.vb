@@ -265,7 +265,7 @@ Partial Public Class window_main
     Private Sub closeMain(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
         ' Closing turns into hiding only when the tray setting is exactly "True" and no real exit
         ' was requested.
-        If My.Settings.internal_settings.<brivivel-settings>(0).<window>(0).<tray>(0).<close>(0).Value = "True" And exiting = False Then
+        If exiting = False AndAlso My.Settings.internal_settings.<brivivel-settings>(0).<window>(0).<tray>(0).<close>(0).Value = "True" Then
             ' Cancelling keeps the form alive; the tray icon then stands in for the window.
             e.Cancel = True
             Me.WindowState = FormWindowState.Minimized

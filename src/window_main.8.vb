@@ -176,9 +176,9 @@ Partial Public Class window_main
                 status_progress.Visible = False
 
                 status_message.Text = "Saved!"
-                ' This keeps the last "\" segment, so "C:\m\a.xml" gives "a.xml".
-                Dim spl As Integer = path_open.Split("\").Length
-                filename = path_open.Split("\")(spl - 1)
+                ' This keeps the last "\" or "/" segment, so "C:\m\a.xml" gives "a.xml".
+                Dim spl As Integer = path_open.Split("\"c, "/"c).Length
+                filename = path_open.Split("\"c, "/"c)(spl - 1)
                 status_file.Text = filename
                 addHistory(path_open)
                 status_message.Visible = True
@@ -291,6 +291,7 @@ Partial Public Class window_main
     Private Sub ExitToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles ExitToolStripMenuItem1.Click
         ' This is set before Close so the flag is already True while the form closes.
         exiting = True
+        tray_icon.Visible = False
         Me.Close()
     End Sub
 

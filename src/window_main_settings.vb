@@ -153,8 +153,8 @@ Partial Public Class window_main
             ' updateFile returns False when it rejects a file, so the string "False" marks
             ' failure. Any other result is the loaded document.
             If new_file.ToString <> "False" Then
-                Dim filepath1 = filepath.Split("\")
-                ' Keeps only the part after the last backslash.
+                Dim filepath1 = filepath.Split("\"c, "/"c)
+                ' Keeps only the part after the last backslash or slash.
                 filename = filepath1(filepath1.Count - 1)
                 status_file.Text = filename
                 path_open = filepath

@@ -1,4 +1,5 @@
 Imports System.IO
+Imports System.Windows.Forms
 Imports NorroLia.My
 
 Public Class CharacterTests
@@ -18,6 +19,14 @@ Public Class CharacterTests
                    Assert.Equal("Fox", player_1().<selection>.Value)
                    Assert.NotEmpty(player_1().<output>.<image>.<base64>.Value)
                    Assert.Equal(16, main.show_image_p1.Image.Width)
+                   main.FlashWindowsToolStripMenuItem.PerformClick()
+                   Dim onForm = Function(c As Control) main.RectangleToClient(c.RectangleToScreen(c.ClientRectangle))
+                   For Each preview In {main.show_image_background_p1, main.show_image_background_p2}
+                       Assert.True(main.ClientRectangle.Contains(onForm(preview)))
+                       For Each other As Control In {main.overlay_field, main.Panel20, main.custom_add, main.custom_remove, main.CheckBox1}
+                           Assert.False(onForm(preview).IntersectsWith(onForm(other)))
+                       Next
+                   Next
 
                    main.file_reload.PerformClick()
                    Assert.Equal("Fox", main.image_p1.SelectedItem)

@@ -30,7 +30,7 @@ Public Class FileTests
                    main.field_ev.Text = "Top 8 with %p1%"
                    main.file_save.PerformClick()
                    Assert.Equal("Saved!", main.status_message.Text)
-                   Assert.EndsWith("save-test.brivivel", main.status_file.Text)
+                   Assert.Equal("save-test.brivivel", main.status_file.Text)
                End Sub)
         Dim saved = XDocument.Load(scene)
         Assert.Equal("Alice", saved.<norrolia>.<fields>.<main>.<field>.First(Function(f) f.@name = "p1").Value)
@@ -74,6 +74,7 @@ Public Class FileTests
                    Assert.Equal("0", main.field_s2.Text)
                    Assert.Equal("Untitled", main.status_file.Text)
                    main.file_open.PerformClick()
+                   Assert.Equal("open-test.brivivel", main.status_file.Text)
                    Assert.Equal("Genesis", main.field_to.Text)
                    Assert.Equal("2", main.field_s2.Text)
                End Sub)

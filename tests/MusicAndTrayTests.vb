@@ -65,8 +65,10 @@ Public Class MusicAndTrayTests
                    Ui.Raise(main, "OnResize", EventArgs.Empty)
                    Assert.False(main.TopMost)
 
+                   main.Close()
                    main.ExitToolStripMenuItem1.PerformClick()
                    Assert.True(main.IsDisposed)
+                   Assert.False(main.tray_icon.Visible)
                End Sub)
     End Sub
 

@@ -97,7 +97,7 @@ Public Class ScoreboardTests
 
                    Ui.Raise(main.panel_color_p1, "OnMouseDown", New MouseEventArgs(MouseButtons.Right, 1, 0, 0, 0))
                    main.player_color_custom.Text = "ff8000"
-                   Ui.Raise(main.player_color_custom, "OnKeyUp", New KeyEventArgs(Keys.Enter))
+                   Ui.Raise(main.player_color_custom, "OnKeyDown", New KeyEventArgs(Keys.Enter))
                    Assert.Equal("#ff8000", storedColor("p1"))
                    Assert.Equal(Color.FromArgb(255, 128, 0).ToArgb, main.panel_color_p1.BackColor.ToArgb)
 
@@ -110,7 +110,7 @@ Public Class ScoreboardTests
 
                    Ui.Raise(main.panel_color_p2, "OnMouseDown", New MouseEventArgs(MouseButtons.Right, 1, 0, 0, 0))
                    main.player_color_custom.Text = "zzzzzz"
-                   Ui.Raise(main.player_color_custom, "OnKeyUp", New KeyEventArgs(Keys.Enter))
+                   Ui.Raise(main.player_color_custom, "OnKeyDown", New KeyEventArgs(Keys.Enter))
                    Assert.Equal("default", storedColor("p2"))
                    Assert.Equal(Color.Black.ToArgb, main.panel_color_p2.BackColor.ToArgb)
                End Sub)
@@ -122,6 +122,7 @@ Public Class ScoreboardTests
         Dim main = Program.Start()
         Ui.Run(Sub()
                    MySettings.Default.internal_settings.<brivivel-settings>.<autocomplete>.<names>(0).Add(<name>Mango</name>)
+                   MySettings.Default.internal_settings.<brivivel-settings>.<autocomplete>.<rounds>(0).Add(<round>Top 8</round>)
                    main.updateAutoComplete()
                    main.field_p1.Text = "Alice"
                    main.field_p2.Text = "Bob"
@@ -133,7 +134,9 @@ Public Class ScoreboardTests
                    Assert.Equal("Alice hands", main.cam1_output.Text)
                    Assert.Equal("Bob face", main.cam2_output.Text)
                    Assert.Contains("Mango", main.field_p2.AutoCompleteCustomSource.Cast(Of String))
-                   Assert.Contains("Grand Finals", main.field_ma.AutoCompleteCustomSource.Cast(Of String))
+                   Assert.Contains("Top 8", main.field_ma.AutoCompleteCustomSource.Cast(Of String))
+                   Assert.DoesNotContain("Top 8", main.field_p1.AutoCompleteCustomSource.Cast(Of String))
+                   Assert.Equal(AutoCompleteMode.Suggest, main.field_ma.AutoCompleteMode)
                End Sub)
     End Sub
 

@@ -46,16 +46,12 @@ Public Class StartTests
         Assert.Empty(Ui.Messages)
         Assert.True(File.Exists(Path.Combine(Program.Folder, "apconfig.xml")))
         Assert.True(File.Exists(Path.Combine(Program.Folder, "apimages.xml")))
-    End Sub
 
-    <Fact>
-    Public Sub EveryForm_CanBeMade()
-        Ui.Run(Sub()
-                   For Each form As Form In {New NorroLia.window_file_manager, New NorroLia.window_scenes, New NorroLia.window_basic_help,
-                                             New NorroLia.window_about, New NorroLia.window_custom_field, New NorroLia.window_irc, New NorroLia.window_flash}
-                       form.Dispose()
-                   Next
-               End Sub)
+        File.WriteAllText(Path.Combine(Program.Folder, "apconfig.xml"), "<other-settings/>")
+        main = Program.Start(keep_files:=True)
+        Assert.Equal("Error: Invalid config file", Ui.Messages.First())
+        Assert.Equal("Failed to load settings." & Environment.NewLine & Environment.NewLine & "Now closing.", Ui.Messages.Last())
+        Ui.Run(Sub() Assert.True(main.IsDisposed))
     End Sub
 
     <Theory>

@@ -22,6 +22,7 @@ Public Class WindowSettingsTests
                    main.ToolStripMenuItem3.PerformClick()
                    flash = MyProject.Forms.window_flash
                    Assert.True(flash.Visible)
+                   Assert.True(Screen.PrimaryScreen.Bounds.Contains(flash.Bounds))
                    Assert.Equal(1, flash.flash_tabs.SelectedIndex)
                    Assert.Equal({"_global"}, flash.flash_scene.Items.Cast(Of String))
                    Assert.Equal({"Ticker", "Text #1", "Text #2"}, flash.flash_field.Items.Cast(Of String).Skip(14))
