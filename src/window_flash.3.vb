@@ -14,7 +14,7 @@ Partial Public Class window_flash
         label_s.Text = ""
 
         Dim query = From p In My.Settings.internal_xml.Descendants("scenes").Elements
-                Where p.Attribute("name").Value = cleanVal(flash_scene.SelectedItem)
+                Where p.Attribute("name").Value = flash_scene.SelectedItem
                 Select p
 
         ' query is a deferred LINQ query, so each Count call searches internal_xml again. Scenes

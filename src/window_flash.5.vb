@@ -117,8 +117,9 @@ Partial Public Class window_flash
                     Next
                 End If
 
-                flash_scene.Items.Remove(flash_scene.SelectedItem)
+                ' The previous scene is selected first, so the removal never leaves nothing selected.
                 flash_scene.SelectedIndex = old_scene_item_slot
+                flash_scene.Items.Remove(debug_scene)
 
                 label_s.Text = "Deleted " & debug_scene
             End If

@@ -50,13 +50,23 @@ Public Class WindowSettingsTests
                    Ui.Raise(flash.flash_scene_add, "OnClick", EventArgs.Empty)
                    Ui.Typed = ""
                    Ui.Raise(flash.flash_scene_add, "OnClick", EventArgs.Empty)
-                   Assert.Equal({"_global", "stage.xml"}, flash.flash_scene.Items.Cast(Of String))
+                   Ui.Typed = "Event"
+                   Ui.Raise(flash.flash_scene_add, "OnClick", EventArgs.Empty)
+                   Assert.Equal({"_global", "stage.xml", "Event"}, flash.flash_scene.Items.Cast(Of String))
+                   flash.flash_scene.SelectedItem = "Event"
+                   flash.flash_x.Value = 150
+                   Ui.Raise(flash.flash_update, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+                   Assert.Equal("Updated Event.txt2", flash.label_s.Text)
                    flash.flash_scene.SelectedItem = "stage.xml"
                    Assert.NotNull(sceneWindow("stage.xml", "txt2"))
                    Assert.Equal(640D, flash.flash_x.Value)
+                   flash.flash_scene.SelectedItem = "Event"
+                   Assert.Equal(150D, flash.flash_x.Value)
+                   flash.flash_scene.SelectedItem = "stage.xml"
                    Ui.Raise(flash.flash_scene_remove, "OnClick", EventArgs.Empty)
-                   Assert.Equal({"_global"}, flash.flash_scene.Items.Cast(Of String))
-                   Assert.Equal({"_global"}, MySettings.Default.internal_xml.<norrolia>.<scenes>.<scene>.Select(Function(s) s.@name))
+                   Assert.Equal({"_global", "Event"}, flash.flash_scene.Items.Cast(Of String))
+                   Assert.Equal("_global", flash.flash_scene.SelectedItem)
+                   Assert.Equal({"_global", "Event"}, MySettings.Default.internal_xml.<norrolia>.<scenes>.<scene>.Select(Function(s) s.@name))
 
                    flash.flash_display.SelectedIndex = 3
                    flash.flash_set_display_default.PerformClick()
@@ -78,7 +88,8 @@ Public Class WindowSettingsTests
                    Assert.True(flash.IsDisposed)
                    Assert.True(main.Enabled)
                End Sub)
-        Assert.Equal(4, Ui.Messages.Count)
+        Assert.Equal({"Warning: Are you sure you want to delete 'stage.xml'?" & Environment.NewLine & "This will delete your configuration for this file.",
+                      "Warning: Are you REALLY sure you want to delete 'stage.xml'?"}, Ui.Messages.Skip(1))
 
         Ui.Typed = Path.Combine(Program.Folder, "flash-test.brivivel")
         Ui.Run(Sub()
