@@ -1,5 +1,6 @@
 // brivivel.as: the overlay's transition script for its text windows.
-// NorroLia lists the transitions from the case lines between the two search markers.
+// NorroLia lists the transitions from the case lines between the two search markers;
+// a [Brivivel:Name] on a case line gives the name it shows.
 package {
 	import flash.display.DisplayObject;
 	import fl.transitions.Tween;
@@ -11,7 +12,7 @@ package {
 				case 'tnet_instant' :
 					target.alpha = 1;
 					break;
-				case 'tnet_fade' :
+				case 'tnet_fade' : // [Brivivel:Fade]
 					new Tween(target, "alpha", null, 0, 1, speed, true);
 					break;
 				case 'tnet_slide' :

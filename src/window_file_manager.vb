@@ -27,10 +27,11 @@ Public Class window_file_manager
                         i = this_line.IndexOf("':", from)
                     End If
                     Dim effect_name = this_line.Substring(from, i - from)
-                    Dim from_effect As Integer = this_line.IndexOf("[Brivivel:") + 6
+                    ' 10 is the length of "[Brivivel:".
+                    Dim from_effect As Integer = this_line.IndexOf("[Brivivel:") + 10
                     Dim i_effect As Integer = this_line.IndexOf("]", from_effect)
                     Dim effect As String
-                    If from_effect > -1 And i_effect > -1 Then
+                    If from_effect > 9 And i_effect > -1 Then
                         effect = this_line.Substring(from_effect, i_effect - from_effect)
                     Else
                         effect = effect_name
@@ -100,14 +101,14 @@ Public Class window_file_manager
 
     Public Function checkFile()
         Dim file_name = My.Settings.internal_xml.<norrolia>(0).<settings>(0).<save>(0).<local>(0).Value & "\" & manage_files.SelectedItem
+        ' Clears every check first, so features from the previously selected file do not
+        ' remain, whether or not this one exists.
+        For i = 0 To manage_feature_list.Items.Count - 1
+            manage_feature_list.SetItemChecked(i, False)
+        Next
         If IO.File.Exists(file_name) = True Then
             Dim valid_file As Boolean = False
             Dim version As String = ""
-            ' Clears every check first, so features from the previously selected file do not
-            ' remain.
-            For i = 0 To manage_feature_list.Items.Count - 1
-                manage_feature_list.SetItemChecked(i, False)
-            Next
 
             Try
                 ' An unknown hash throws KeyNotFoundException. The empty Catch then leaves
@@ -149,16 +150,18 @@ Public Class window_file_manager
 
     Public Function scanFiles()
         manage_files.Items.Clear()
-        My.Settings.file_list.Clear()
+        ' The setting has no default, so the list is made anew rather than cleared.
+        My.Settings.file_list = New ArrayList()
         Dim file_location As String = manage_default_location.Text
         For Each foundFile As String In My.Computer.FileSystem.GetFiles(file_location)
             Dim file_header As New IO.StreamReader(foundFile)
             ' "CWS" is the signature of a compressed SWF file. Files with any other first three
-            ' characters are skipped.
-            Dim nl = file_header.ReadLine().Substring(0, 3)
+            ' characters, or an empty file, are skipped.
+            Dim nl = Strings.Left(file_header.ReadLine(), 3)
+            file_header.Close()
             If nl = "CWS" Then
-                ' Keeps only the part after the last backslash.
-                Dim new_file As String = foundFile.Substring(foundFile.LastIndexOf("\") + 1, foundFile.Length - foundFile.LastIndexOf("\") - 1)
+                ' Keeps only the part after the last folder separator ("\" on Windows).
+                Dim new_file As String = foundFile.Substring(foundFile.LastIndexOf(IO.Path.DirectorySeparatorChar) + 1, foundFile.Length - foundFile.LastIndexOf(IO.Path.DirectorySeparatorChar) - 1)
                 My.Settings.file_list.Add(new_file)
             End If
         Next
@@ -210,7 +213,7 @@ Public Class window_file_manager
             ' name inside the wanted folder works.
             Dim file_path As String = folder_search.FileName.ToString.Substring(0, folder_search.FileName.ToString().LastIndexOf("\"))
             manage_default_location.Text = file_path
-            My.Settings.internal_settings.<brivivel-settings>(0).<save>(0).<local>(0).SetValue(file_path)
+            My.Settings.internal_xml.<norrolia>(0).<settings>(0).<save>(0).<local>(0).SetValue(file_path)
             ' scanFiles fills and selects the list first, so checkFile below has a selected item.
             Me.scanFiles()
             Me.updateManage()

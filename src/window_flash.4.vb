@@ -234,12 +234,13 @@ Partial Public Class window_flash
 
                     leg_id = sb.Substring(leg_start, leg_end - leg_start)
 
-                    Dim s_start As Integer = sb.IndexOf("[Brivivel:") + 6
+                    ' The 10 is the length of "[Brivivel:", so "[Brivivel:Fade]" gives the name "Fade".
+                    Dim s_start As Integer = sb.IndexOf("[Brivivel:") + 10
                     Dim s_end As Integer = sb.IndexOf("]", s_start)
 
-                    ' When "[Brivivel:" is absent, IndexOf gives -1, so s_start is 5, and the
+                    ' When "[Brivivel:" is absent, IndexOf gives -1, so s_start is 9, and the
                     ' display name falls back to the id.
-                    If s_start > 5 And s_end > -1 Then
+                    If s_start > 9 And s_end > -1 Then
 
                         leg_n = sb.Substring(s_start, s_end - s_start)
 

@@ -112,7 +112,8 @@ Partial Public Class window_flash
                            Select el
 
                 If xml_node.Count > 0 Then
-                    For Each el In xml_node
+                    ' ToList takes the matches first, since removing one ends a live enumeration.
+                    For Each el In xml_node.ToList()
                         el.Remove()
                     Next
                 End If

@@ -57,6 +57,10 @@ Public Class CustomFieldTests
                    Assert.Equal("l3t", dialog.custom_key.Text)
                    dialog.btn_ok.PerformClick()
                    Ui.Raise(main.custom_add, "OnClick", EventArgs.Empty)
+                   MyProject.Forms.window_custom_field.custom_name.Text = "3 Laps"
+                   Assert.Equal("3l", MyProject.Forms.window_custom_field.custom_key.Text)
+                   MyProject.Forms.window_custom_field.btn_ok.PerformClick()
+                   Ui.Raise(main.custom_add, "OnClick", EventArgs.Empty)
                    dialog = MyProject.Forms.window_custom_field
                    For Each entry In {({"", ""}), ({"Tournament", "to2"}), ({"Speed", ""}), ({"Speed", "p1"}), ({"Speed", "abcd"}), ({"Speed", "l3t"}), ({"Text #1", "zz"})}
                        dialog.custom_name.Text = entry(0)
@@ -70,7 +74,7 @@ Public Class CustomFieldTests
         Ui.Run(Sub()
                    Ui.Raise(dialog, "OnKeyDown", New KeyEventArgs(Keys.Escape))
                    Assert.True(main.Enabled)
-                   Assert.Equal(18, main.overlay_field.Items.Count)
+                   Assert.Equal(19, main.overlay_field.Items.Count)
                End Sub)
     End Sub
 

@@ -27,7 +27,7 @@ Public Class WindowSettingsTests
                    Assert.Equal({"_global"}, flash.flash_scene.Items.Cast(Of String))
                    Assert.Equal({"Ticker", "Text #1", "Text #2"}, flash.flash_field.Items.Cast(Of String).Skip(14))
                    Assert.Equal({"Arial"}, flash.flash_font.Items.Cast(Of String))
-                   Assert.Equal({"tnet_instant", "tnet_fade", "tnet_slide"}, flash.flash_transition.Items.Cast(Of String))
+                   Assert.Equal({"tnet_instant", "Fade", "tnet_slide"}, flash.flash_transition.Items.Cast(Of String))
                    Assert.Equal("false", sceneWindow("_global", "to").@enabled)
                    Assert.Equal(640D, flash.flash_x.Value)
                    Assert.Equal({500D, 20D, 500D, 20D}, {flash.flash_mask_tr_x.Value, flash.flash_mask_tr_y.Value, flash.flash_mask_br_x.Value, flash.flash_mask_br_y.Value})
@@ -63,6 +63,7 @@ Public Class WindowSettingsTests
                    flash.flash_scene.SelectedItem = "Event"
                    Assert.Equal(150D, flash.flash_x.Value)
                    flash.flash_scene.SelectedItem = "stage.xml"
+                   MySettings.Default.internal_xml.<norrolia>.<scenes>(0).Add(<scene name="stage.xml"/>)
                    Ui.Raise(flash.flash_scene_remove, "OnClick", EventArgs.Empty)
                    Assert.Equal({"_global", "Event"}, flash.flash_scene.Items.Cast(Of String))
                    Assert.Equal("_global", flash.flash_scene.SelectedItem)
