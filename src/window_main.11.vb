@@ -135,8 +135,9 @@ Partial Public Class window_main
                 setPlayerColor(player_selection, "#" & cd.Color.ToArgb.ToString("x8").Substring(2, 6), cd.Color)
             End If
         ElseIf e.Button = Windows.Forms.MouseButtons.Right Then
-            ' Only a stored "#" value is put back in the edit box. Preset names leave it empty.
-            If getPlayerColor(1).ToString.Length > 1 And getPlayerColor(1).ToString.Substring(0, 1) = "#" Then
+            ' Only a stored "#" value is put back in the edit box. Preset names, or no stored
+            ' colour, leave it empty.
+            If getPlayerColor(1) IsNot Nothing AndAlso getPlayerColor(1).ToString.Length > 1 AndAlso getPlayerColor(1).ToString.Substring(0, 1) = "#" Then
                 player_color_custom.Text = getPlayerColor(1).replace("#", "")
             Else
                 player_color_custom.Text = ""
@@ -155,7 +156,7 @@ Partial Public Class window_main
                 setPlayerColor(player_selection, "#" & cd.Color.ToArgb.ToString("x8").Substring(2, 6), cd.Color)
             End If
         ElseIf e.Button = Windows.Forms.MouseButtons.Right Then
-            If getPlayerColor(2).ToString.Length > 1 And getPlayerColor(2).ToString.Substring(0, 1) = "#" Then
+            If getPlayerColor(2) IsNot Nothing AndAlso getPlayerColor(2).ToString.Length > 1 AndAlso getPlayerColor(2).ToString.Substring(0, 1) = "#" Then
                 player_color_custom.Text = getPlayerColor(2).replace("#", "")
             Else
                 player_color_custom.Text = ""

@@ -73,8 +73,22 @@ Partial Public Class window_main
     End Sub
 
     Private Sub show_image_background_p2_MouseUp(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles show_image_p2.MouseUp
+        ' Stores the second image's dropped position as the first image's handler does.
         If image_controls = True Then
             image_drag = 0
+            Dim image_category As Object = image_category_p2.SelectedItem
+            Dim image_category_id As Integer = image_category_p2.SelectedIndex
+            Dim image_name As Object = image_p2.SelectedItem
+
+            If image_category_id > 0 Then
+                Dim m1 = From el As XElement In My.Settings.internal_images.<brivivel-images>(0).Elements Where el.Name = image_category Select el
+                Dim m2 = From i As XElement In m1.Elements Where i.Name = image_name Select i
+                For Each el As XElement In m2
+                    el.<x>(0).SetValue(show_image_p2.Location.X)
+                    el.<y>(0).SetValue(show_image_p2.Location.Y)
+                Next
+            End If
+            Call updateCharacterDisplay()
         End If
     End Sub
 #End Region

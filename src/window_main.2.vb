@@ -151,9 +151,10 @@ Partial Public Class window_main
         Dim a As Assembly = Assembly.GetExecutingAssembly()
         ' The name must include the root namespace. If the resource is absent, the null stream
         ' makes the StreamReader constructor throw.
-        Dim stream As New IO.StreamReader(a.GetManifestResourceStream("NorroLia.default_images.xml"))
-        Dim xdoc As XDocument = XDocument.Load(stream)
-        Return xdoc
+        Using stream As New IO.StreamReader(a.GetManifestResourceStream("NorroLia.default_images.xml"))
+            Dim xdoc As XDocument = XDocument.Load(stream)
+            Return xdoc
+        End Using
     End Function
 
 End Class

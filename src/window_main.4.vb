@@ -74,7 +74,7 @@ Partial Public Class window_main
         Dim builder As New System.Text.StringBuilder
         Dim ref As Integer
         For i As Integer = 1 To 8 Step 1
-            ref = rand.Next(0, 35)
+            ref = rand.Next(0, stemp_id.Length)
             builder.Append(stemp_id.Substring(ref, 1))
         Next
         ' The template's id element is created empty and filled here, so every call returns a

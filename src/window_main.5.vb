@@ -77,7 +77,7 @@ Partial Public Class window_main
 
     Public Function loadCustom() As Boolean
 
-        If field_misc_1_select.Items.Count > 1 Then
+        If field_misc_1_select.Items.Count > 0 Then
 
             found_m1 = False
             found_m2 = False
@@ -238,7 +238,8 @@ Partial Public Class window_main
     End Sub
 
     Public Sub window_main_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        window_irc.clsIRC.Disconnect()
+        ' A close that closeMain turned into hiding in the tray keeps the IRC connection.
+        If Not e.Cancel Then window_irc.clsIRC.Disconnect()
     End Sub
 
     Function ImageToBase64(ByVal image As Image, ByVal format As System.Drawing.Imaging.ImageFormat) As String

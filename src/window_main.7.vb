@@ -66,7 +66,10 @@ Partial Public Class window_main
                 ' first.
                 Dim ppath As String = (path_images & "\" & My.Settings.internal_xml.<norrolia>(0).<characters>(0).<player-1>(0).<output>(0).<image>(0).<path>(0).Value).Replace("\"c, IO.Path.DirectorySeparatorChar)
                 tip_instant.SetToolTip(panel_color_p1, ppath)
-                My.Settings.internal_xml.<norrolia>(0).<characters>(0).<player-1>(0).<output>(0).<image>(0).Add(New XElement("base64", ImageToBase64(System.Drawing.Image.FromFile(ppath), Imaging.ImageFormat.Png)))
+                ' Disposing the image lets go of the file once its Base64 text is made.
+                Using base64_image = System.Drawing.Image.FromFile(ppath)
+                    My.Settings.internal_xml.<norrolia>(0).<characters>(0).<player-1>(0).<output>(0).<image>(0).Add(New XElement("base64", ImageToBase64(base64_image, Imaging.ImageFormat.Png)))
+                End Using
                 Dim ppb As XElement = getImage(1)
                 'تعیین تصویر
                 Dim image_ As Image = Image.FromFile(ppath)
@@ -94,9 +97,12 @@ Partial Public Class window_main
                 My.Settings.internal_xml.<norrolia>(0).<characters>(0).<player-1>(0).ReplaceWith(character_none_p1)
                 Dim ppath As String = (path_images & "\" & My.Settings.internal_xml.<norrolia>(0).<characters>(0).<player-1>(0).<output>(0).<image>(0).<path>(0).Value).Replace("\"c, IO.Path.DirectorySeparatorChar)
                 tip_instant.SetToolTip(panel_color_p1, ppath)
-                My.Settings.internal_xml.<norrolia>(0).<characters>(0).<player-1>(0).<output>(0).<image>(0).Add(New XElement("base64", ImageToBase64(System.Drawing.Image.FromFile(ppath), Imaging.ImageFormat.Png)))
+                Using base64_image = System.Drawing.Image.FromFile(ppath)
+                    My.Settings.internal_xml.<norrolia>(0).<characters>(0).<player-1>(0).<output>(0).<image>(0).Add(New XElement("base64", ImageToBase64(base64_image, Imaging.ImageFormat.Png)))
+                End Using
                 Dim ppb As XElement = getImage(1)
                 Dim image_ As Image = Image.FromFile(ppath)
+                image_.Dispose()
             Catch ex As Exception
             End Try
         End If
@@ -117,7 +123,9 @@ Partial Public Class window_main
                 My.Settings.internal_xml.<norrolia>(0).<characters>(0).<player-2>(0).<output>(0).Add(getImage(2))
                 Dim ppath As String = (path_images & "\" & My.Settings.internal_xml.<norrolia>(0).<characters>(0).<player-2>(0).<output>(0).<image>(0).<path>(0).Value).Replace("\"c, IO.Path.DirectorySeparatorChar)
                 tip_instant.SetToolTip(panel_color_p2, ppath)
-                My.Settings.internal_xml.<norrolia>(0).<characters>(0).<player-2>(0).<output>(0).<image>(0).Add(New XElement("base64", ImageToBase64(System.Drawing.Image.FromFile(ppath), Imaging.ImageFormat.Png)))
+                Using base64_image = System.Drawing.Image.FromFile(ppath)
+                    My.Settings.internal_xml.<norrolia>(0).<characters>(0).<player-2>(0).<output>(0).<image>(0).Add(New XElement("base64", ImageToBase64(base64_image, Imaging.ImageFormat.Png)))
+                End Using
                 Dim ppb As XElement = getImage(2)
                 'تعیین تصویر
                 Dim image_ As Image = Image.FromFile(ppath)
@@ -142,9 +150,12 @@ Partial Public Class window_main
                 My.Settings.internal_xml.<norrolia>(0).<characters>(0).<player-2>(0).ReplaceWith(character_none_p2)
                 Dim ppath As String = (path_images & "\" & My.Settings.internal_xml.<norrolia>(0).<characters>(0).<player-2>(0).<output>(0).<image>(0).<path>(0).Value).Replace("\"c, IO.Path.DirectorySeparatorChar)
                 tip_instant.SetToolTip(panel_color_p2, ppath)
-                My.Settings.internal_xml.<norrolia>(0).<characters>(0).<player-2>(0).<output>(0).<image>(0).Add(New XElement("base64", ImageToBase64(System.Drawing.Image.FromFile(ppath), Imaging.ImageFormat.Png)))
+                Using base64_image = System.Drawing.Image.FromFile(ppath)
+                    My.Settings.internal_xml.<norrolia>(0).<characters>(0).<player-2>(0).<output>(0).<image>(0).Add(New XElement("base64", ImageToBase64(base64_image, Imaging.ImageFormat.Png)))
+                End Using
                 Dim ppb As XElement = getImage(1)
                 Dim image_ As Image = Image.FromFile(ppath)
+                image_.Dispose()
             Catch ex As Exception
 
             End Try

@@ -137,56 +137,60 @@ Partial Public Class window_main
         ' nothing.
         If saving = False Then
             saving = True
-            Dim changed = False
+            ' Finally lets a save that failed part way leave the next save free to run.
+            Try
+                Dim changed = False
 
-            ' The dialog only appears when there is no current path or for Save As.
-            If path_open = "" Or save_as Then
-                If dialog_save.ShowDialog() = Windows.Forms.DialogResult.OK Then
-                    path_open = dialog_save.FileName
-                    changed = True
-                Else
+                ' The dialog only appears when there is no current path or for Save As.
+                If path_open = "" Or save_as Then
+                    If dialog_save.ShowDialog() = Windows.Forms.DialogResult.OK Then
+                        path_open = dialog_save.FileName
+                        changed = True
+                    Else
+                        status_message.Text = "Saving..."
+                        status_message.Visible = True
+                        status_progress.Value = 0
+                        status_progress.Visible = True
+                    End If
+                End If
+                ' A plain save with a known path writes at once. A Save As writes only if the dialog
+                ' returned OK.
+                If path_open <> "" And (changed Or save_as = False) Then
                     status_message.Text = "Saving..."
                     status_message.Visible = True
                     status_progress.Value = 0
                     status_progress.Visible = True
+                    status_progress.Value = 20
+
+                    My.Settings.internal_settings.Save(path_config)
+                    ' field_p1 is a TextBox, so only TextBoxes are copied into the XML.
+                    Dim config = updateInternal(My.Settings.internal_xml, Me.Controls, field_p1.GetType())
+                    My.Settings.internal_xml = config
+                    saveFiles()
+                    status_progress.Value = 40
+
+                    If File.Exists(path_config) Then
+                        status_progress.Value = 100
+                    Else
+                        status_progress.Value = 0
+                    End If
+
+                    status_progress.Visible = False
+
+                    status_message.Text = "Saved!"
+                    ' This keeps the last "\" or "/" segment, so "C:\m\a.xml" gives "a.xml".
+                    Dim spl As Integer = path_open.Split("\"c, "/"c).Length
+                    filename = path_open.Split("\"c, "/"c)(spl - 1)
+                    status_file.Text = filename
+                    addHistory(path_open)
+                    status_message.Visible = True
+                    clear_save.Enabled = True
                 End If
-            End If
-            ' A plain save with a known path writes at once. A Save As writes only if the dialog
-            ' returned OK.
-            If path_open <> "" And (changed Or save_as = False) Then
-                status_message.Text = "Saving..."
-                status_message.Visible = True
                 status_progress.Value = 0
-                status_progress.Visible = True
-                status_progress.Value = 20
-
-                My.Settings.internal_settings.Save(path_config)
-                ' field_p1 is a TextBox, so only TextBoxes are copied into the XML.
-                Dim config = updateInternal(My.Settings.internal_xml, Me.Controls, field_p1.GetType())
-                My.Settings.internal_xml = config
-                saveFiles()
-                status_progress.Value = 40
-
-                If File.Exists(path_config) Then
-                    status_progress.Value = 100
-                Else
-                    status_progress.Value = 0
-                End If
-
                 status_progress.Visible = False
-
-                status_message.Text = "Saved!"
-                ' This keeps the last "\" or "/" segment, so "C:\m\a.xml" gives "a.xml".
-                Dim spl As Integer = path_open.Split("\"c, "/"c).Length
-                filename = path_open.Split("\"c, "/"c)(spl - 1)
-                status_file.Text = filename
-                addHistory(path_open)
-                status_message.Visible = True
-                clear_save.Enabled = True
-            End If
-            status_progress.Value = 0
-            status_progress.Visible = False
-            saving = False
+            Finally
+                saving = False
+            End Try
             Return 1
         Else
             Return 0
@@ -236,17 +240,17 @@ Partial Public Class window_main
         status_message.Text = ""
         status_message.Visible = True
         ' Selections are restored by index after loadImages. If a list changed, the index now
-        ' points at whatever item sits there, and an index past the end throws
-        ' ArgumentOutOfRangeException.
+        ' points at whatever item sits there, and an index past the end of a shortened list
+        ' becomes its last item.
         Dim ic1 As Integer = image_category_p1.SelectedIndex
         Dim ic2 As Integer = image_category_p2.SelectedIndex
         Dim i1 As Integer = image_p1.SelectedIndex
         Dim i2 As Integer = image_p2.SelectedIndex
         loadImages()
-        image_category_p1.SelectedIndex = ic1
-        image_category_p2.SelectedIndex = ic2
-        image_p1.SelectedIndex = i1
-        image_p2.SelectedIndex = i2
+        image_category_p1.SelectedIndex = Math.Min(ic1, image_category_p1.Items.Count - 1)
+        image_category_p2.SelectedIndex = Math.Min(ic2, image_category_p2.Items.Count - 1)
+        image_p1.SelectedIndex = Math.Min(i1, image_p1.Items.Count - 1)
+        image_p2.SelectedIndex = Math.Min(i2, image_p2.Items.Count - 1)
         If loadSet(True) Then
             status_message.Text = "Refeshed"
         End If

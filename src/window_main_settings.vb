@@ -90,7 +90,7 @@ Partial Public Class window_main
             ToolStripMenuOpenBrivivelDir.ToolTipText = My.Application.Info.DirectoryPath
 
             If My.Settings.internal_settings.Elements("brivivel-settings")(0).Elements("window")(0).Elements("on-top")(0) = "True" Then
-                TopMost = False
+                TopMost = True
             End If
 
             ' Joins the text of paths/ext with its filename attribute. Example: "out" and "scene"

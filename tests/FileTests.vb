@@ -61,6 +61,23 @@ Public Class FileTests
     End Sub
 
     <Fact>
+    Public Sub Save_ThatFails_LeavesTheNextSaveWorking()
+        Dim main = Program.Start()
+        Dim scene = newPath("failed-save-test.brivivel")
+        Ui.Typed = scene
+        Ui.Run(Sub()
+                   settings.<paths>.<files>(0).@enabled = "true"
+                   settings.<paths>.<files>(0).Value = "/dev/null/out"
+                   Assert.ThrowsAny(Of IOException)(Sub() main.file_save.PerformClick())
+                   settings.<paths>.<files>(0).@enabled = "false"
+                   main.field_p1.Text = "Carol"
+                   main.file_save.PerformClick()
+                   Assert.Equal("Saved!", main.status_message.Text)
+               End Sub)
+        Assert.Equal("Carol", XDocument.Load(scene).<norrolia>.<fields>.<main>.<field>.First(Function(f) f.@name = "p1").Value)
+    End Sub
+
+    <Fact>
     Public Sub SaveAs_New_Open_BringsTheSceneBack()
         Dim main = Program.Start()
         Dim scene = newPath("open-test.brivivel")

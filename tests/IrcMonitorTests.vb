@@ -78,6 +78,11 @@ Public Class IrcMonitorTests
                    Assert.Contains("!! Found 2 commands" & vbLf & "Found: [p1:Ann]" & vbLf & "Found: [s1:3]", irc.irc_display.Text.Replace(vbCr, ""))
                    Assert.Contains("JOIN :#brivivel", irc.irc_display.Text)
                    Assert.Contains("JOIN :#second", irc.irc_display.Text)
+                   Dim tray_close = MySettings.Default.internal_settings.<brivivel-settings>.<window>.<tray>.<close>(0)
+                   tray_close.Value = "True"
+                   main.Close()
+                   Assert.True(irc.clsIRC.Connected)
+                   tray_close.Value = "False"
                    irc.Close()
                    Assert.True(irc.IsDisposed)
                    Assert.False(irc.clsIRC.Connected)

@@ -113,6 +113,15 @@ Public Class ScoreboardTests
                    Ui.Raise(main.player_color_custom, "OnKeyDown", New KeyEventArgs(Keys.Enter))
                    Assert.Equal("default", storedColor("p2"))
                    Assert.Equal(Color.Black.ToArgb, main.panel_color_p2.BackColor.ToArgb)
+
+                   ' A scene that stores no colour for a player.
+                   main.player_color_custom.Text = "abc"
+                   MySettings.Default.internal_xml.<norrolia>.<fields>.<main>.<field>.Attributes("color").Remove()
+                   Ui.Raise(main.panel_color_p1, "OnMouseDown", New MouseEventArgs(MouseButtons.Right, 1, 0, 0, 0))
+                   Assert.Equal("", main.player_color_custom.Text)
+                   main.player_color_custom.Text = "abc"
+                   Ui.Raise(main.panel_color_p2, "OnMouseDown", New MouseEventArgs(MouseButtons.Right, 1, 0, 0, 0))
+                   Assert.Equal("", main.player_color_custom.Text)
                End Sub)
     End Sub
 
