@@ -18,6 +18,9 @@ Public Module Ui
 
     Private Sub start()
         If invoker IsNot Nothing Then Return
+        ' Mono's file dialogs fall back to the Desktop folder when the folder they remember is gone, and
+        ' save nothing while the folder they show is missing.
+        IO.Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory))
         Dim ready As New ManualResetEvent(False)
         Dim thread As New Thread(Sub()
                                      invoker = New Control()
