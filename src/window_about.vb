@@ -1,6 +1,6 @@
 Public NotInheritable Class window_about
 
-    Private Sub AboutBox1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub window_about_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' Set the title of the form.
         Dim applicationTitle As String
         ' VB treats Nothing as "", so a missing or empty title falls back to the assembly name.

@@ -140,10 +140,9 @@ Public Class window_custom_field
     End Sub
 
     ''' <summary>
-    ''' Although named TextChanged, this runs on GotFocus. Once the key box has been entered, name
-    ''' edits stop overwriting the key.
+    ''' Once the key box has been entered, name edits stop overwriting the key.
     ''' </summary>
-    Private Sub custom_key_TextChanged(sender As Object, e As EventArgs) Handles custom_key.GotFocus
+    Private Sub custom_key_GotFocus(sender As Object, e As EventArgs) Handles custom_key.GotFocus
         focused_key = True
     End Sub
 

@@ -34,7 +34,7 @@ Partial Class window_file_manager
         Me.manage_transition_list = New System.Windows.Forms.ListBox()
         Me.Label3 = New System.Windows.Forms.Label()
         Me.manage_file_version = New System.Windows.Forms.Label()
-        Me.Button1 = New System.Windows.Forms.Button()
+        Me.manage_add_file = New System.Windows.Forms.Button()
         Me.Button2 = New System.Windows.Forms.Button()
         Me.manage_file_result = New System.Windows.Forms.Label()
         Me.folder_search = New System.Windows.Forms.OpenFileDialog()
@@ -145,16 +145,16 @@ Partial Class window_file_manager
         Me.manage_file_version.Text = "Unknown Version"
         Me.manage_file_version.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'Button1
+        'manage_add_file
         '
-        Me.Button1.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
-        Me.Button1.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.Button1.Location = New System.Drawing.Point(12, 184)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(89, 23)
-        Me.Button1.TabIndex = 7
-        Me.Button1.Text = "Add File"
-        Me.Button1.UseVisualStyleBackColor = False
+        Me.manage_add_file.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.manage_add_file.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.manage_add_file.Location = New System.Drawing.Point(12, 184)
+        Me.manage_add_file.Name = "manage_add_file"
+        Me.manage_add_file.Size = New System.Drawing.Size(89, 23)
+        Me.manage_add_file.TabIndex = 7
+        Me.manage_add_file.Text = "Add File"
+        Me.manage_add_file.UseVisualStyleBackColor = False
         '
         'Button2
         '
@@ -210,7 +210,7 @@ Partial Class window_file_manager
         Me.Controls.Add(Me.manage_feature_list)
         Me.Controls.Add(Me.manage_file_result)
         Me.Controls.Add(Me.Button2)
-        Me.Controls.Add(Me.Button1)
+        Me.Controls.Add(Me.manage_add_file)
         Me.Controls.Add(Me.manage_file_version)
         Me.Controls.Add(Me.GroupBox1)
         Me.Controls.Add(Me.manage_files)
@@ -240,7 +240,7 @@ Partial Class window_file_manager
     Friend WithEvents manage_transition_list As System.Windows.Forms.ListBox
     Friend WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents manage_file_version As System.Windows.Forms.Label
-    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents manage_add_file As System.Windows.Forms.Button
     Friend WithEvents Button2 As System.Windows.Forms.Button
     Friend WithEvents manage_file_result As System.Windows.Forms.Label
     Friend WithEvents manage_browse_folder As System.Windows.Forms.Button

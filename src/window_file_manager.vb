@@ -207,7 +207,7 @@ Public Class window_file_manager
 
     End Sub
 
-    Private Sub set_folder_Click(sender As Object, e As EventArgs) Handles manage_browse_folder.Click
+    Private Sub manage_browse_folder_Click(sender As Object, e As EventArgs) Handles manage_browse_folder.Click
         If folder_search.ShowDialog() = Windows.Forms.DialogResult.OK Then
             ' Drops the file name so only the folder is kept. CheckFileExists is off, so any typed
             ' name inside the wanted folder works.
@@ -221,11 +221,11 @@ Public Class window_file_manager
         End If
     End Sub
 
-    Private Sub ListBox1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles manage_files.SelectedIndexChanged
+    Private Sub manage_files_SelectedIndexChanged(sender As Object, e As EventArgs) Handles manage_files.SelectedIndexChanged
         Me.checkFile()
     End Sub
 
-    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+    Private Sub manage_add_file_Click(sender As Object, e As EventArgs) Handles manage_add_file.Click
         ' checks for bad name
         If ((manage_file_name.Text.IndexOf("[") > -1 Or manage_file_name.Text.IndexOf("]") > -1 Or manage_file_name.Text.IndexOf("] <- [") > -1) Or manage_file_name.Text.Trim() = "") Then
             MsgBox("Invalid filename")

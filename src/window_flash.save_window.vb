@@ -167,7 +167,7 @@ Partial Public Class window_flash
     End Sub
 
 
-    Private Sub flash_update_Click(sender As Object, e As MouseEventArgs) Handles flash_update.MouseDown
+    Private Sub flash_update_MouseDown(sender As Object, e As MouseEventArgs) Handles flash_update.MouseDown
         ' A right click only shows the remembered scene and field; only a left click saves.
         If e.Button = Windows.Forms.MouseButtons.Right Then
             MsgBox("last_scene: " & My.Settings.flash_scene_last & Environment.NewLine & _

@@ -27,7 +27,7 @@ Partial Public Class window_flash
         End If
     End Sub
 
-    Private Sub flash_scene_add_MouseHover(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles flash_scene_add.MouseEnter
+    Private Sub flash_scene_add_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles flash_scene_add.MouseEnter
         flash_scene_add.BackgroundImage = My.Resources.add_1
     End Sub
 
@@ -35,7 +35,7 @@ Partial Public Class window_flash
         flash_scene_add.BackgroundImage = My.Resources.add_0
     End Sub
 
-    Private Sub flash_scene_remove_MouseHover(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles flash_scene_remove.MouseEnter
+    Private Sub flash_scene_remove_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles flash_scene_remove.MouseEnter
         flash_scene_remove.BackgroundImage = My.Resources.minus_1
     End Sub
 
@@ -43,7 +43,7 @@ Partial Public Class window_flash
         flash_scene_remove.BackgroundImage = My.Resources.minus_0
     End Sub
 
-    Private Sub flash_preset_add_MouseHover(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles flash_preset_add.MouseEnter
+    Private Sub flash_preset_add_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles flash_preset_add.MouseEnter
         flash_preset_add.BackgroundImage = My.Resources.add_1
     End Sub
 
@@ -51,7 +51,7 @@ Partial Public Class window_flash
         flash_preset_add.BackgroundImage = My.Resources.add_0
     End Sub
 
-    Private Sub flash_preset_remove_MouseHover(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles flash_preset_remove.MouseEnter
+    Private Sub flash_preset_remove_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles flash_preset_remove.MouseEnter
         flash_preset_remove.BackgroundImage = My.Resources.minus_1
     End Sub
 

@@ -23,7 +23,7 @@ Public Class window_irc
     ''' again, which re-enters here and takes the Else branch to disconnect. Without the flag the
     ''' second Close would prompt again.
     ''' </summary>
-    Private Sub window_irc_Load(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub window_irc_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         If close_window = False And clsIRC.Connected = True Then
             e.Cancel = True
             If MsgBox("Do you want to close the IRC connection?", MsgBoxStyle.OkCancel) = MsgBoxResult.Ok Then
@@ -211,7 +211,7 @@ Public Class window_irc
     End Function
 
 
-    Private Sub irc_connection_change_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles irc_main_connect.Click
+    Private Sub irc_main_connect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles irc_main_connect.Click
         If clsIRC.Connected = True Then
             clsIRC.Disconnect()
             Me.irc_display.AppendText("Disconnected." & vbCrLf)

@@ -29,12 +29,12 @@ Partial Class window_main
         Me.ToolStripSeparator2 = New System.Windows.Forms.ToolStripSeparator()
         Me.OpenRecentToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripSeparator8 = New System.Windows.Forms.ToolStripSeparator()
-        Me.ToolStripMenuItem9 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ClearRecentToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripMenuOpenBrivivelDir = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripSeparator1 = New System.Windows.Forms.ToolStripSeparator()
         Me.ExitToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ToolStripMenuItem3 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.WindowSettingsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.FlashWindowsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripSeparator16 = New System.Windows.Forms.ToolStripSeparator()
         Me.irc_manager_btn = New System.Windows.Forms.ToolStripMenuItem()
@@ -427,7 +427,7 @@ Partial Class window_main
         '
         'OpenRecentToolStripMenuItem
         '
-        Me.OpenRecentToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripSeparator8, Me.ToolStripMenuItem9})
+        Me.OpenRecentToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripSeparator8, Me.ClearRecentToolStripMenuItem})
         Me.OpenRecentToolStripMenuItem.Name = "OpenRecentToolStripMenuItem"
         resources.ApplyResources(Me.OpenRecentToolStripMenuItem, "OpenRecentToolStripMenuItem")
         '
@@ -436,10 +436,10 @@ Partial Class window_main
         Me.ToolStripSeparator8.Name = "ToolStripSeparator8"
         resources.ApplyResources(Me.ToolStripSeparator8, "ToolStripSeparator8")
         '
-        'ToolStripMenuItem9
+        'ClearRecentToolStripMenuItem
         '
-        Me.ToolStripMenuItem9.Name = "ToolStripMenuItem9"
-        resources.ApplyResources(Me.ToolStripMenuItem9, "ToolStripMenuItem9")
+        Me.ClearRecentToolStripMenuItem.Name = "ClearRecentToolStripMenuItem"
+        resources.ApplyResources(Me.ClearRecentToolStripMenuItem, "ClearRecentToolStripMenuItem")
         '
         'ToolStripMenuOpenBrivivelDir
         '
@@ -458,14 +458,14 @@ Partial Class window_main
         '
         'ToolStripMenuItem1
         '
-        Me.ToolStripMenuItem1.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItem3, Me.FlashWindowsToolStripMenuItem, Me.ToolStripSeparator16, Me.irc_manager_btn, Me.MiraVelExclusiveToolStripMenuItem, Me.ToolStripSeparator20})
+        Me.ToolStripMenuItem1.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.WindowSettingsToolStripMenuItem, Me.FlashWindowsToolStripMenuItem, Me.ToolStripSeparator16, Me.irc_manager_btn, Me.MiraVelExclusiveToolStripMenuItem, Me.ToolStripSeparator20})
         Me.ToolStripMenuItem1.Name = "ToolStripMenuItem1"
         resources.ApplyResources(Me.ToolStripMenuItem1, "ToolStripMenuItem1")
         '
-        'ToolStripMenuItem3
+        'WindowSettingsToolStripMenuItem
         '
-        Me.ToolStripMenuItem3.Name = "ToolStripMenuItem3"
-        resources.ApplyResources(Me.ToolStripMenuItem3, "ToolStripMenuItem3")
+        Me.WindowSettingsToolStripMenuItem.Name = "WindowSettingsToolStripMenuItem"
+        resources.ApplyResources(Me.WindowSettingsToolStripMenuItem, "WindowSettingsToolStripMenuItem")
         '
         'FlashWindowsToolStripMenuItem
         '

@@ -101,7 +101,7 @@ Partial Public Class window_main
     Private Sub player_color_dark_Click(sender As Object, e As EventArgs) Handles player_color_dark.Click
         setPlayerColor(player_selection, "dark")
     End Sub
-    Private Sub player_color_custom_Click(sender As Object, e As KeyEventArgs) Handles player_color_custom.KeyUp, player_color_custom.KeyDown
+    Private Sub player_color_custom_KeyUpDown(sender As Object, e As KeyEventArgs) Handles player_color_custom.KeyUp, player_color_custom.KeyDown
         ' Runs on every key press and release, so the box always holds bare hex and the "#" is
         ' added only when committing.
         player_color_custom.Text = player_color_custom.Text.Replace("#", "")
@@ -169,13 +169,13 @@ Partial Public Class window_main
         ' text.
         field_mu.Text = "%pid:" & sender.Name.ToString & "%"
     End Sub
-    Private Sub field_s1_Click(sender As Object, e As MouseEventArgs) Handles field_s1.MouseDown
+    Private Sub field_s1_MouseDown(sender As Object, e As MouseEventArgs) Handles field_s1.MouseDown
         If e.Button = Windows.Forms.MouseButtons.Right Then
             player_selection = 1
             score_select.Show(MousePosition.X, MousePosition.Y)
         End If
     End Sub
-    Private Sub field_s2_Click(sender As Object, e As MouseEventArgs) Handles field_s2.MouseDown
+    Private Sub field_s2_MouseDown(sender As Object, e As MouseEventArgs) Handles field_s2.MouseDown
         If e.Button = Windows.Forms.MouseButtons.Right Then
             player_selection = 2
             score_select.Show(MousePosition.X, MousePosition.Y)
@@ -217,7 +217,7 @@ Partial Public Class window_main
         End If
     End Sub
 
-    Private Sub Button4_Click(sender As Object, e As EventArgs) Handles camera_swap.Click
+    Private Sub camera_swap_Click(sender As Object, e As EventArgs) Handles camera_swap.Click
         ' A temporary copy of the first field keeps its text while the second field's text
         ' overwrites it.
         Dim cam_swap = field_cam1.Text

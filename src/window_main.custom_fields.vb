@@ -37,7 +37,7 @@ Partial Public Class window_main
 
     End Sub
 
-    Private Sub ToolStripMenuItem3_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem3.Click
+    Private Sub ToolStripMenuItem3_Click(sender As Object, e As EventArgs) Handles WindowSettingsToolStripMenuItem.Click
         ' The "/" gives a Double, which is rounded when stored as Integer. For example, a main
         ' window 800 wide at X 100 with a 400 wide dialog gives X 300.
         Dim window_center_x As Integer = ((Me.Width - window_flash.Width) / 2) + Me.Location.X
@@ -52,7 +52,7 @@ Partial Public Class window_main
 
     End Sub
 
-    Private Sub ToolStripMenuItem10_Click(sender As Object, e As EventArgs) Handles s1_up.Click
+    Private Sub s1_up_Click(sender As Object, e As EventArgs) Handles s1_up.Click
         ' The counter steps only when the text is numeric; otherwise the click is ignored.
         ' Fractions are kept, so 2.5 becomes 3.5.
         If IsNumeric(field_s1.Text) Then
@@ -61,7 +61,7 @@ Partial Public Class window_main
         End If
     End Sub
 
-    Private Sub ToolStripMenuItem12_Click(sender As Object, e As EventArgs) Handles s1_down.Click
+    Private Sub s1_down_Click(sender As Object, e As EventArgs) Handles s1_down.Click
         If IsNumeric(field_s1.Text) Then
             field_s1.Text = CDbl(field_s1.Text) - 1
             saveButton(False)
@@ -184,7 +184,7 @@ Partial Public Class window_main
         End If
     End Sub
 
-    Private Sub flash_fieldfile_SelectedIndexChanged(sender As Object, e As EventArgs) Handles overlay_field.SelectedIndexChanged
+    Private Sub overlay_field_SelectedIndexChanged(sender As Object, e As EventArgs) Handles overlay_field.SelectedIndexChanged
         'only go on if page is done loading and has loaded once
         If CBool(loaded_once) Then
             'disable everything

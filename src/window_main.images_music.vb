@@ -12,7 +12,7 @@ Partial Public Class window_main
     ''' name in the settings XML. Category index 0 is skipped, so that entry never stores a
     ''' position.
     ''' </summary>
-    Private Sub show_image_background_p1_MouseUp(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles show_image_p1.MouseUp
+    Private Sub show_image_p1_MouseUp(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles show_image_p1.MouseUp
         If image_controls = True Then
             image_drag = 0
             Dim image_category As Object = image_category_p1.SelectedItem
@@ -72,7 +72,7 @@ Partial Public Class window_main
         End If
     End Sub
 
-    Private Sub show_image_background_p2_MouseUp(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles show_image_p2.MouseUp
+    Private Sub show_image_p2_MouseUp(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles show_image_p2.MouseUp
         ' Stores the second image's dropped position as the first image's handler does.
         If image_controls = True Then
             image_drag = 0
@@ -93,8 +93,8 @@ Partial Public Class window_main
     End Sub
 #End Region
 
-#Region "CenterToolStripMenuItem_Click"
-    Private Sub CenterToolStripMenuItem_Click(sender As Object, e As System.EventArgs) Handles image_center.Click, image_center_horizontal.Click, image_center_vertical.Click, image_align_top.Click, image_align_bottom.Click, image_align_left.Click, image_align_right.Click
+#Region "image_align_Click"
+    Private Sub image_align_Click(sender As Object, e As System.EventArgs) Handles image_center.Click, image_center_horizontal.Click, image_center_vertical.Click, image_align_top.Click, image_align_bottom.Click, image_align_left.Click, image_align_right.Click
         If image_right_select = 1 Then
             ' Offset that centres the image in its panel. Example: panel 300 wide and image 101
             ' wide gives 149.5, and Point converts that to a whole number.
@@ -204,7 +204,7 @@ Partial Public Class window_main
 #End Region
 
     ''' <summary>
-    ''' Records the panel as last clicked. The image's own MouseUp is handled by the other overload
+    ''' Records the panel as last clicked. The image's own MouseUp is handled by show_image_p1_MouseUp
     ''' above.
     ''' </summary>
     Private Sub show_image_background_p1_MouseUp(sender As Object, e As System.EventArgs) Handles show_image_background_p1.MouseUp
@@ -308,7 +308,7 @@ Partial Public Class window_main
         End If
     End Sub
 
-    Private Sub LoadNamesFromGetjohnscomToolStripMenuItem_Click(sender As Object, e As System.EventArgs) Handles LoadNamesFromZalmetracomToolStripMenuItem.Click
+    Private Sub LoadNamesFromZalmetracomToolStripMenuItem_Click(sender As Object, e As System.EventArgs) Handles LoadNamesFromZalmetracomToolStripMenuItem.Click
         ' Old names are removed before the reachability check, so an unreachable host leaves the
         ' list empty.
         My.Settings.internal_settings.<brivivel-settings>(0).<autocomplete>(0).<names>(0).RemoveNodes()
@@ -328,7 +328,7 @@ Partial Public Class window_main
         System.Diagnostics.Process.Start("http://panel.example/")
     End Sub
 
-    Private Sub ToolStripMenuItem2_Click(sender As Object, e As System.EventArgs) Handles irc_manager_btn.Click
+    Private Sub irc_manager_btn_Click(sender As Object, e As System.EventArgs) Handles irc_manager_btn.Click
         ' Already-visible window is left alone. This form is its owner.
         If window_irc.Visible = False Then
             window_irc.Show(Me)

@@ -58,7 +58,7 @@ Partial Class window_main
     Friend WithEvents OpenRecentToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents tip_instant As System.Windows.Forms.ToolTip
     Friend WithEvents tip_med As System.Windows.Forms.ToolTip
-    Friend WithEvents ToolStripMenuItem3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents WindowSettingsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents FlashWindowsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents player_swap As System.Windows.Forms.Button
     Friend WithEvents Panel2 As System.Windows.Forms.Panel

@@ -29,7 +29,7 @@ Partial Class window_main
     Friend WithEvents custom_swap As System.Windows.Forms.Button
     Friend WithEvents clear_save As System.Windows.Forms.Timer
     Friend WithEvents ToolStripSeparator8 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents ToolStripMenuItem9 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ClearRecentToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents dialog_save As System.Windows.Forms.SaveFileDialog
     Friend WithEvents dialog_open As System.Windows.Forms.OpenFileDialog
     Friend WithEvents status_file As System.Windows.Forms.ToolStripStatusLabel

@@ -189,11 +189,11 @@ Partial Public Class window_main
         Return True
     End Function
 
-    Private Sub OpenRecentToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles OpenRecentToolStripMenuItem.MouseHover
+    Private Sub OpenRecentToolStripMenuItem_MouseHover(sender As Object, e As EventArgs) Handles OpenRecentToolStripMenuItem.MouseHover
         recentList()
     End Sub
 
-    Private Sub ToolStripMenuItem9_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem9.Click
+    Private Sub ToolStripMenuItem9_Click(sender As Object, e As EventArgs) Handles ClearRecentToolStripMenuItem.Click
         ' Clearing is saved to path_config at once, then the menu is rebuilt to show "(empty)".
         My.Settings.internal_settings.Elements("brivivel-settings")(0).Elements("recent")(0).RemoveNodes()
         My.Settings.internal_settings.Save(path_config)

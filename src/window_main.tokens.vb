@@ -3,7 +3,7 @@ Imports System.Runtime.InteropServices
 Partial Public Class window_main
     Inherits System.Windows.Forms.Form
 
-    Private Sub Form1_Min(sender As Object, e As EventArgs) Handles Me.Resize
+    Private Sub window_main_Resize(sender As Object, e As EventArgs) Handles Me.Resize
         Try
             ' Only the exact string "True" turns this on, and a missing setting is ignored by the
             ' Catch.

@@ -12,7 +12,7 @@ Public Class window_scenes
         flash_setting_scene.SelectedIndex = 0
     End Sub
 
-    Private Sub TextBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles file_setting_add.KeyDown
+    Private Sub file_setting_add_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles file_setting_add.KeyDown
         If e.KeyValue = 13 Then
         End If
     End Sub

@@ -140,7 +140,7 @@ Public Class FileTests
                    main.file_new.PerformClick()
                    items(0).PerformClick()
                    Assert.Equal("recent-3.brivivel", main.field_to.Text)
-                   main.ToolStripMenuItem9.PerformClick()
+                   main.ClearRecentToolStripMenuItem.PerformClick()
                    Assert.Equal("(empty)", main.OpenRecentToolStripMenuItem.DropDownItems(0).Text)
                End Sub)
         Assert.Empty(XDocument.Load(Path.Combine(Program.Folder, "apconfig.xml")).<brivivel-settings>.<recent>.<file>)

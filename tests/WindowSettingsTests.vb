@@ -19,7 +19,7 @@ Public Class WindowSettingsTests
         MySettings.Default.flash_display_default = 1
         Dim flash As NorroLia.window_flash = Nothing
         Ui.Run(Sub()
-                   main.ToolStripMenuItem3.PerformClick()
+                   main.WindowSettingsToolStripMenuItem.PerformClick()
                    flash = MyProject.Forms.window_flash
                    Assert.True(flash.Visible)
                    Assert.True(Screen.PrimaryScreen.Bounds.Contains(flash.Bounds))
