@@ -74,9 +74,9 @@ Public Class window_custom_field
                     window_main.field_misc_1_select.Items.Add(custom_name.Text)
                     window_main.field_misc_2_select.Items.Add(custom_name.Text)
 
-                    Dim test As New XElement("field")
-                    test.Add("")
-                    My.Settings.internal_xml.Descendants("custom")(0).Add(test)
+                    Dim new_field As New XElement("field")
+                    new_field.Add("")
+                    My.Settings.internal_xml.Descendants("custom")(0).Add(new_field)
                     ' The key goes in the name attribute, where loadCustom reads it.
                     My.Settings.internal_xml.Descendants("custom")(0).Elements.Last.SetAttributeValue("name", custom_key.Text)
                     My.Settings.internal_xml.Descendants("custom")(0).Elements.Last.SetAttributeValue("long", custom_name.Text)

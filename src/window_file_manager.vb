@@ -174,7 +174,6 @@ Public Class window_file_manager
             ' The reserved names "_global" and "_none" are never listed, and names already found
             ' on disk are not added twice.
             If res.@name <> "_global" And res.@name <> "_none" Then
-                Dim new_file As String = res.@name
                 If Not My.Settings.file_list.Contains(res.@name) Then
                     My.Settings.file_list.Add(res.@name)
                 End If
@@ -211,7 +210,7 @@ Public Class window_file_manager
         If folder_search.ShowDialog() = Windows.Forms.DialogResult.OK Then
             ' Drops the file name so only the folder is kept. CheckFileExists is off, so any typed
             ' name inside the wanted folder works.
-            Dim file_path As String = folder_search.FileName.ToString.Substring(0, folder_search.FileName.ToString().LastIndexOf("\"))
+            Dim file_path As String = folder_search.FileName.Substring(0, folder_search.FileName.LastIndexOf("\"))
             manage_default_location.Text = file_path
             My.Settings.internal_xml.<norrolia>(0).<settings>(0).<save>(0).<local>(0).SetValue(file_path)
             ' scanFiles fills and selects the list first, so checkFile below has a selected item.

@@ -184,9 +184,7 @@ Partial Public Class window_flash
                 'add to XML main file
                 If query.Count = 1 Then
                     For Each scene In query
-                        Dim added_text = "Added: " & Environment.NewLine & new_variable.ToString & Environment.NewLine & " to " & Environment.NewLine & scene.ToString
                         scene.Add(new_variable)
-                        Dim log_path = My.Application.Info.DirectoryPath.ToString & "\error_log.txt"
                         ' The recursive call runs only after scene.Add, so the second query finds
                         ' exactly this node and fills the form from its defaults instead of
                         ' creating another one. The settings are saved after that call.

@@ -196,7 +196,7 @@ Partial Public Class window_flash
 
     Function loadTransitions()
 
-        Dim sr As New System.IO.StreamReader(My.Application.Info.DirectoryPath.ToString + "\brivivel.as")
+        Dim sr As New System.IO.StreamReader(My.Application.Info.DirectoryPath + "\brivivel.as")
         Dim sb As String = ""
         Dim sf As Integer = 0
         Dim x As Integer = 0

@@ -81,9 +81,9 @@ Partial Public Class window_flash
     Private Sub flash_scene_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles flash_scene.SelectedIndexChanged
         ' The "_global" scene can never be removed.
         If flash_scene.SelectedItem = "_global" Then
-            flash_scene_remove.Enabled = 0
+            flash_scene_remove.Enabled = False
         Else
-            flash_scene_remove.Enabled = 1
+            flash_scene_remove.Enabled = True
         End If
     End Sub
 
@@ -140,8 +140,7 @@ Partial Public Class window_flash
                 If flash_color.Text.Substring(0, 1) = "#" Then
                     flash_color_display.BackColor = ColorTranslator.FromHtml(flash_color.Text)
                 Else
-                    Dim full_hex = "#" & flash_color.Text
-                    flash_color_display.BackColor = ColorTranslator.FromHtml(full_hex)
+                    flash_color_display.BackColor = ColorTranslator.FromHtml("#" & flash_color.Text)
                 End If
                 ' Clears the image left behind by an earlier unparsable value.
                 flash_color_display.BackgroundImage = Nothing

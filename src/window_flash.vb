@@ -52,7 +52,7 @@ Partial Public Class window_flash
     ''' The settings path comes from the program's own folder, not the working directory. The file
     ''' therefore stays beside the program however the program is started.
     ''' </summary>
-    Dim filepath As String = My.Application.Info.DirectoryPath.ToString & "\spconfig.xml"
+    Dim filepath As String = My.Application.Info.DirectoryPath & "\spconfig.xml"
     ''' <summary>
     ''' This is the built-in layout the settings start from. Element names and nesting are the shape
     ''' of the window settings, so renaming or moving a node here changes which values can be found

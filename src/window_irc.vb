@@ -179,7 +179,7 @@ Public Class window_irc
             Dim line As String = Replace(Replace(arrData(iX), vbLf, ""), vbCr, "")
 
             If Trim(line) <> "" Then
-                brivivelIRC((arrData(iX)))
+                brivivelIRC(arrData(iX))
                 Try
                     ' Appending goes through Invoke so the RichTextBox is only touched on the UI
                     ' thread.
@@ -220,7 +220,7 @@ Public Class window_irc
         Else
 
             Dim ircPort As Integer = 6667
-            clsIRC.Connect("irc.glados.tv", 6667, False, "", "")
+            clsIRC.Connect("irc.glados.tv", ircPort, False, "", "")
 
             UpdateStatus()
         End If

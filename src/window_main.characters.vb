@@ -100,9 +100,6 @@ Partial Public Class window_main
                 Using base64_image = System.Drawing.Image.FromFile(ppath)
                     My.Settings.internal_xml.<norrolia>(0).<characters>(0).<player-1>(0).<output>(0).<image>(0).Add(New XElement("base64", ImageToBase64(base64_image, Imaging.ImageFormat.Png)))
                 End Using
-                Dim ppb As XElement = getImage(1)
-                Dim image_ As Image = Image.FromFile(ppath)
-                image_.Dispose()
             Catch ex As Exception
             End Try
         End If
@@ -153,9 +150,6 @@ Partial Public Class window_main
                 Using base64_image = System.Drawing.Image.FromFile(ppath)
                     My.Settings.internal_xml.<norrolia>(0).<characters>(0).<player-2>(0).<output>(0).<image>(0).Add(New XElement("base64", ImageToBase64(base64_image, Imaging.ImageFormat.Png)))
                 End Using
-                Dim ppb As XElement = getImage(1)
-                Dim image_ As Image = Image.FromFile(ppath)
-                image_.Dispose()
             Catch ex As Exception
 
             End Try

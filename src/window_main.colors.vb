@@ -69,8 +69,6 @@ Partial Public Class window_main
         Dim ele_img = From n As XElement In My.Settings.internal_xml.<norrolia>(0).<fields>(0).<main>(0).Elements
                         Where n.@color IsNot Nothing And n.@player = player
 
-        Dim img_equal = -1
-
         ' The player's own element under main receives the string, not the panel's Color.
         If ele_img.Count > 0 Then
             For Each target_ele In ele_img
@@ -109,15 +107,15 @@ Partial Public Class window_main
         Try
             color_output.BackColor = ColorTranslator.FromHtml("#" & player_color_custom.Text)
 
-            ' Key code 13 is Enter. Other keys only update the preview swatch.
-            If e.KeyCode = 13 Then
+            ' Enter commits. Other keys only update the preview swatch.
+            If e.KeyCode = Keys.Enter Then
                 setPlayerColor(player_selection, "#" & player_color_custom.Text)
             End If
         Catch ex As Exception
             color_output.BackColor = ConvertToRbg(player_color_custom.Text)
 
             ' Enter on text that cannot be converted marks the panel as "bad".
-            If e.KeyCode = 13 Then
+            If e.KeyCode = Keys.Enter Then
                 setPlayerColor(player_selection, "bad")
             End If
         End Try

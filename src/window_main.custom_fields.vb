@@ -96,7 +96,7 @@ Partial Public Class window_main
     Private Sub field_misc_1_select_SelectedIndexChanged(sender As Object, e As EventArgs) Handles field_misc_1_select.SelectedIndexChanged
         ' Nothing happens until loaded_custom is true (an unset value converts to False), so
         ' filling the selectors during load writes no sel1 and leaves the fields alone.
-        If CBool(loaded_custom) Then
+        If loaded_custom Then
             If field_misc_1_select.SelectedIndex <= 0 Then
                 'the default option aka "default" is selected, or none (the chosen field was removed)
                 valid_custom_1 = False
@@ -143,7 +143,7 @@ Partial Public Class window_main
     End Sub
 
     Private Sub field_misc_2_select_SelectedIndexChanged(sender As Object, e As EventArgs) Handles field_misc_2_select.SelectedIndexChanged
-        If CBool(loaded_custom) Then
+        If loaded_custom Then
             If field_misc_2_select.SelectedIndex <= 0 Then
                 'the default option aka "default" is selected, or none (the chosen field was removed)
                 valid_custom_2 = False
@@ -186,7 +186,7 @@ Partial Public Class window_main
 
     Private Sub overlay_field_SelectedIndexChanged(sender As Object, e As EventArgs) Handles overlay_field.SelectedIndexChanged
         'only go on if page is done loading and has loaded once
-        If CBool(loaded_once) Then
+        If loaded_once Then
             'disable everything
             loaded = False
 

@@ -18,7 +18,6 @@ Partial Public Class window_main
             Dim image_category As Object = image_category_p1.SelectedItem
             Dim image_category_id As Integer = image_category_p1.SelectedIndex
             Dim image_name As Object = image_p1.SelectedItem
-            Dim image_id As Integer = image_p1.SelectedIndex
 
             If image_category_id > 0 Then
                 Dim m1 = From el As XElement In My.Settings.internal_images.<brivivel-images>(0).Elements Where el.Name = image_category Select el
@@ -57,8 +56,7 @@ Partial Public Class window_main
             ElseIf e.Button = Windows.Forms.MouseButtons.Right Then
                 ' The menu click handler reads this to pick which image to move.
                 image_right_select = 2
-                Dim p As New System.Drawing.Point(MousePosition.X, MousePosition.Y)
-                image_menu.Show(p)
+                image_menu.Show(New Point(MousePosition.X, MousePosition.Y))
             End If
         End If
     End Sub
@@ -249,7 +247,6 @@ Partial Public Class window_main
         Dim image_category As Object = image_category_p2.SelectedItem
         Dim image_category_id As Integer = image_category_p2.SelectedIndex
         Dim image_name As Object = image_p2.SelectedItem
-        Dim image_id As Integer = image_p2.SelectedIndex
 
         If image_category_id > 0 Then
             Dim m1 = From el As XElement In My.Settings.internal_images.<brivivel-images>(0).Elements Where el.Name = image_category Select el
@@ -318,7 +315,7 @@ Partial Public Class window_main
             ' its first character. Trim then removes what is left of each line ending. Example:
             ' "ann" CR LF "bob" gives "ann" and "bob". A trailing line break adds one empty name.
             For Each val As String In getjohns.Split(Environment.NewLine)
-                My.Settings.internal_settings.<brivivel-settings>(0).<autocomplete>(0).<names>(0).Add(New XElement("name", val.ToString.Trim()))
+                My.Settings.internal_settings.<brivivel-settings>(0).<autocomplete>(0).<names>(0).Add(New XElement("name", val.Trim()))
             Next
             updateAutoComplete()
         End If

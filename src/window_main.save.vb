@@ -3,10 +3,6 @@ Partial Public Class window_main
     Inherits System.Windows.Forms.Form
 
 
-    'Form state variables
-    'Load states
-
-
     Public Function updateInternal(config As XDocument, col As Control.ControlCollection, ctrlType As System.Type) As XDocument
         For Each ctrl As Control In col
             ' Only controls of ctrlType whose name starts with "field_" are copied, and names
@@ -104,7 +100,7 @@ Partial Public Class window_main
                             ' External is True only when path_obs exists after the creation
                             ' attempt. Otherwise nothing is written.
                             If External And path_obs <> "" Then
-                                My.Computer.FileSystem.WriteAllText(path_obs & "\" & field.@name.ToString & ".txt", field_obj, False)
+                                My.Computer.FileSystem.WriteAllText(path_obs & "\" & field.@name & ".txt", field_obj, False)
                             End If
                         End If
                     End If
@@ -133,7 +129,7 @@ Partial Public Class window_main
         Return config
     End Function
     Public Function saveButton(Optional ByVal save_as As Boolean = False) As Boolean
-        ' This guards against re-entry: a second call while saving returns 0 (False) and does
+        ' This guards against re-entry: a second call while saving returns False and does
         ' nothing.
         If saving = False Then
             saving = True
@@ -164,8 +160,7 @@ Partial Public Class window_main
 
                     My.Settings.internal_settings.Save(path_config)
                     ' field_p1 is a TextBox, so only TextBoxes are copied into the XML.
-                    Dim config = updateInternal(My.Settings.internal_xml, Me.Controls, field_p1.GetType())
-                    My.Settings.internal_xml = config
+                    My.Settings.internal_xml = updateInternal(My.Settings.internal_xml, Me.Controls, field_p1.GetType())
                     saveFiles()
                     status_progress.Value = 40
 
@@ -191,9 +186,9 @@ Partial Public Class window_main
             Finally
                 saving = False
             End Try
-            Return 1
+            Return True
         Else
-            Return 0
+            Return False
         End If
 
     End Function
@@ -304,8 +299,6 @@ Partial Public Class window_main
     End Sub
 
     Private Sub field_misc_SelectedIndexChanged(sender As Object, e As EventArgs)
-        Dim customs = My.Settings.internal_settings.Descendants("custom").ElementAtOrDefault(0)
-
     End Sub
 
     Private Sub field_misc_1_TextChanged(sender As Object, e As EventArgs) Handles field_misc_1.TextChanged

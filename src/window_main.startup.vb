@@ -6,27 +6,24 @@ Partial Public Class window_main
     Public Function fillFields()
 
         ' Each (0) takes the first matching element of the settings XML.
-        Dim p1_category = My.Settings.internal_xml.<norrolia>(0).<characters>(0).<player-1>(0).<category>(0).Value.ToString
-        Dim p2_category = My.Settings.internal_xml.<norrolia>(0).<characters>(0).<player-2>(0).<category>(0).Value.ToString
+        Dim p1_category = My.Settings.internal_xml.<norrolia>(0).<characters>(0).<player-1>(0).<category>(0).Value
+        Dim p2_category = My.Settings.internal_xml.<norrolia>(0).<characters>(0).<player-2>(0).<category>(0).Value
 
-        Dim p1_name = My.Settings.internal_xml.<norrolia>(0).<characters>(0).<player-1>(0).<selection>(0).Value.ToString
-        Dim p2_name = My.Settings.internal_xml.<norrolia>(0).<characters>(0).<player-2>(0).<selection>(0).Value.ToString
+        Dim p1_name = My.Settings.internal_xml.<norrolia>(0).<characters>(0).<player-1>(0).<selection>(0).Value
+        Dim p2_name = My.Settings.internal_xml.<norrolia>(0).<characters>(0).<player-2>(0).<selection>(0).Value
 
         Dim main_fields = _
                 From fields In My.Settings.internal_xml.<norrolia>(0).<fields>(0).<main>(0).Elements
                 Select (fields)
 
         For Each field In main_fields
-            Dim field_found As Control = Nothing
-
             ' The search covers nested controls too. A setting is written only when exactly one
             ' control is named "field_" plus its name, so no match or a duplicate name leaves the
             ' fields unchanged.
             Dim field_searchbox() As Control = Me.Controls.Find("field_" & field.@name, True)
 
             If field_searchbox.Count = 1 Then
-                field_found = field_searchbox(0)
-                field_found.Text = field.Value
+                field_searchbox(0).Text = field.Value
             End If
 
         Next
@@ -247,9 +244,7 @@ Partial Public Class window_main
         ' built.
         Using m As New MemoryStream()
             image.Save(m, format)
-            Dim imageBytes As Byte() = m.ToArray()
-            Dim base64String As String = Convert.ToBase64String(imageBytes)
-            Return base64String
+            Return Convert.ToBase64String(m.ToArray())
         End Using
     End Function
 

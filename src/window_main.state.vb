@@ -15,13 +15,13 @@ Partial Public Class window_main
     ''' Keeps only the drive part of the application folder, e.g. "C:" from "C:\Tools\App". For a
     ''' network path it yields "\\".
     ''' </summary>
-    Public path_drive As String = My.Application.Info.DirectoryPath.ToString.Substring(0, 2)
+    Public path_drive As String = My.Application.Info.DirectoryPath.Substring(0, 2)
     Public path_open As String = ""
     ''' <summary>
     ''' Ends with a backslash so the file paths below can be appended without a separator.
     ''' path_images and path_obs have no trailing backslash.
     ''' </summary>
-    Public path_app As String = My.Application.Info.DirectoryPath.ToString & "\"
+    Public path_app As String = My.Application.Info.DirectoryPath & "\"
     Public path_config As String = path_app & "apconfig.xml"
     Public path_imgconf As String = path_app & "apimages.xml"
     Public path_images As String = path_app & "html5\images"
@@ -152,8 +152,7 @@ Partial Public Class window_main
         ' The name must include the root namespace. If the resource is absent, the null stream
         ' makes the StreamReader constructor throw.
         Using stream As New IO.StreamReader(a.GetManifestResourceStream("NorroLia.default_images.xml"))
-            Dim xdoc As XDocument = XDocument.Load(stream)
-            Return xdoc
+            Return XDocument.Load(stream)
         End Using
     End Function
 

@@ -109,7 +109,7 @@ Partial Public Class window_main
         ' "false" from the template, and json is never changed here.
         If Directory.Exists(path_app & "html5\overlays") Then xdoc.<brivivel-settings>(0).<paths>(0).<ext>(0).@xml = "true"
         ' The version sits on the root element, not in the declaration.
-        xdoc.<brivivel-settings>(0).@version = CStr(program_version_number)
+        xdoc.<brivivel-settings>(0).@version = program_version_number
 
         Return xdoc
     End Function

@@ -25,7 +25,6 @@ Partial Public Class window_main
         Close()
     End Sub
     Function regText(inname As String, input As String, Optional live As Boolean = False)
-        Dim regtemp = input
         If live = True Then
             ' Live mode fills %p1% and %p2% from the text boxes before the stored-field pass, so a
             ' stored field with the same name never overrides them.

@@ -29,8 +29,4 @@ Partial Public Class window_main
     Friend WithEvents image_category_p2 As System.Windows.Forms.ComboBox
     Friend WithEvents panel_color_p2 As System.Windows.Forms.Panel
 
-
-
-    'draging images
-
 End Class

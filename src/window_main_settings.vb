@@ -1,13 +1,6 @@
 Partial Public Class window_main
     Inherits System.Windows.Forms.Form
 
-    '--------------------------------
-    '--------  Globalize XML  -------
-    '--------------------------------
-    '--------------------------------
-    '-------  Controls Image  -------
-    '--------------------------------
-
     Public Function openConfig(Optional e As Boolean = True) As Boolean
 
         ' When image controls are off, both preview boxes are disabled before any settings load.
@@ -106,21 +99,17 @@ Partial Public Class window_main
     End Function
 
     Public Function addHistory(filepath As String) As Boolean
-        Dim loadfile_path = filepath
-
 
         ' Any existing entry for the same path is removed before the path is appended again. Each
         ' path is then listed once, and the list runs from oldest to newest.
-        Dim query = From node In My.Settings.internal_settings.Elements("brivivel-settings")(0).Elements("recent")(0).Elements() Where node.Value = loadfile_path Select node
-        Dim new_file = New XElement("file", loadfile_path)
+        Dim query = From node In My.Settings.internal_settings.Elements("brivivel-settings")(0).Elements("recent")(0).Elements() Where node.Value = filepath Select node
         If query.Count > 0 Then
             For Each file In query
                 file.Remove()
             Next
         End If
-        My.Settings.internal_settings.Elements("brivivel-settings")(0).Elements("recent")(0).Add(new_file)
+        My.Settings.internal_settings.Elements("brivivel-settings")(0).Elements("recent")(0).Add(New XElement("file", filepath))
 
-        ' << ADD HISTORY LIMIT >>
         Dim query_count = From node In My.Settings.internal_settings.Elements("brivivel-settings")(0).Elements("recent")(0).Elements("file")
         ' The max attribute is read as a number here, so the list is trimmed only when it holds
         ' more files than max.

@@ -13,7 +13,7 @@ Public Class window_scenes
     End Sub
 
     Private Sub file_setting_add_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles file_setting_add.KeyDown
-        If e.KeyValue = 13 Then
+        If e.KeyValue = Keys.Enter Then
         End If
     End Sub
 
