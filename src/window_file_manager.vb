@@ -157,9 +157,9 @@ Public Class window_file_manager
             Dim file_header As New IO.StreamReader(foundFile)
             ' "CWS" is the signature of a compressed SWF file. Files with any other first three
             ' characters, or an empty file, are skipped.
-            Dim nl = Strings.Left(file_header.ReadLine(), 3)
+            Dim signature = Strings.Left(file_header.ReadLine(), 3)
             file_header.Close()
-            If nl = "CWS" Then
+            If signature = "CWS" Then
                 ' Keeps only the part after the last folder separator ("\" on Windows).
                 Dim new_file As String = foundFile.Substring(foundFile.LastIndexOf(IO.Path.DirectorySeparatorChar) + 1, foundFile.Length - foundFile.LastIndexOf(IO.Path.DirectorySeparatorChar) - 1)
                 My.Settings.file_list.Add(new_file)
@@ -169,8 +169,8 @@ Public Class window_file_manager
         ' second scan
         Dim el = My.Settings.internal_xml.<norrolia>
 
-        Dim kml = From pmt In el.Descendants("scenes").<scene> Select pmt
-        For Each res In kml
+        Dim scene_list = From scene In el.Descendants("scenes").<scene> Select scene
+        For Each res In scene_list
             ' The reserved names "_global" and "_none" are never listed, and names already found
             ' on disk are not added twice.
             If res.@name <> "_global" And res.@name <> "_none" Then
@@ -195,8 +195,8 @@ Public Class window_file_manager
 
     Private Sub window_file_manager_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         'ajoute le contenu de la liste
-        Dim eg = From el In My.Settings.internal_xml.<norrolia>(0).<brivivel>(0).Elements() Select el
-        For Each res In eg
+        Dim files = From el In My.Settings.internal_xml.<norrolia>(0).<brivivel>(0).Elements() Select el
+        For Each res In files
             manage_files.Items.Add(res.@name)
         Next
         ' hash references

@@ -56,8 +56,8 @@ Partial Public Class window_flash
         End If
         ' The custom_list_r keys are appended after the custom labels. The field list must be
         ' complete before the last used field is restored below.
-        For Each __flash As KeyValuePair(Of String, String) In window_main.custom_list_r
-            flash_field.Items.Add(__flash.Key)
+        For Each custom_field As KeyValuePair(Of String, String) In window_main.custom_list_r
+            flash_field.Items.Add(custom_field.Key)
         Next
         For x = 0 To flash_field.Items.Count - 1
             If found2 = False Then
@@ -164,9 +164,9 @@ Partial Public Class window_flash
             Case "Text 8"
                 val = "t8"
             Case Else
-                For Each __custom In window_main.custom_list_r
-                    If __custom.Key = val Then
-                        val = __custom.Value
+                For Each custom_field In window_main.custom_list_r
+                    If custom_field.Key = val Then
+                        val = custom_field.Value
                     End If
                 Next
         End Select

@@ -130,26 +130,26 @@ Partial Public Class window_flash
 
             ElseIf query2.Count = 0 Then 'no node found, creating!
                 'new node
-                Dim new_variable = New XElement("window")
-                new_variable.Add(New XAttribute("name", "?"))
-                new_variable.Add(New XAttribute("enabled", "false")) 'because still template
+                Dim new_window = New XElement("window")
+                new_window.Add(New XAttribute("name", "?"))
+                new_window.Add(New XAttribute("enabled", "false")) 'because still template
 
                 ' The default entry has the same element layout that the load branch reads. For
                 ' example, pos 640.0/360.0 and scale 1.00/1.00 with linked set to true.
-                new_variable.Add(New XElement("text",
+                new_window.Add(New XElement("text",
                                           New XElement("font", "Arial"),
                                           New XElement("width", "1000"),
                                           New XElement("align", "center"),
                                           New XElement("color", "#FFFFFF")))
-                new_variable.Add(New XElement("pos",
+                new_window.Add(New XElement("pos",
                                           New XElement("x", "640.0"),
                                           New XElement("y", "360.0")))
-                new_variable.Add(New XElement("transform",
+                new_window.Add(New XElement("transform",
                                           New XElement("scale", New XAttribute("linked", "true"),
                                                                New XElement("x", "1.00"),
                                                                New XElement("y", "1.00")),
                                           New XElement("rotation", "0")))
-                new_variable.Add(New XElement("display",
+                new_window.Add(New XElement("display",
                                           New XElement("mode", "1"),
                                           New XElement("ruler", "200"),
                                           New XElement("mask",
@@ -163,14 +163,14 @@ Partial Public Class window_flash
                                                       New XElement("br-y", "20"))))
 
                 ' The image element is written here, but the load branch above never reads it.
-                new_variable.Add(New XElement("effects",
+                new_window.Add(New XElement("effects",
                                           New XElement("transition",
                                                       New XElement("type", "tnet_instant"),
                                                       New XElement("speed", "1.00")),
                                           New XElement("image", New XAttribute("pos", "0"))))
 
                 'save to memory
-                With new_variable
+                With new_window
                     ' The template was built with name "?". It has to carry the cleaned field name
                     ' before it is added, otherwise the recursive load would not match it and
                     ' would create the node again.
@@ -184,7 +184,7 @@ Partial Public Class window_flash
                 'add to XML main file
                 If query.Count = 1 Then
                     For Each scene In query
-                        scene.Add(new_variable)
+                        scene.Add(new_window)
                         ' The recursive call runs only after scene.Add, so the second query finds
                         ' exactly this node and fills the form from its defaults instead of
                         ' creating another one. The settings are saved after that call.

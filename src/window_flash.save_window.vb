@@ -197,62 +197,62 @@ Partial Public Class window_flash
     Function loadTransitions()
 
         Dim sr As New System.IO.StreamReader(My.Application.Info.DirectoryPath + "\brivivel.as")
-        Dim sb As String = ""
+        Dim line As String = ""
         Dim sf As Integer = 0
-        Dim x As Integer = 0
-        Dim leg_start As Integer
-        Dim leg_end As Integer
-        Dim leg_id As String
-        Dim leg_n As String
+        Dim in_search As Integer = 0
+        Dim id_start As Integer
+        Dim id_end As Integer
+        Dim transition_id As String
+        Dim transition_name As String
 
         While ((Not sr.Peek() = -1) And sf = 0)
 
-            sb = sr.ReadLine()
+            line = sr.ReadLine()
 
             ' Only case lines between the Start and End markers are collected, and a marker on a
             ' later line switches collection off again.
-            If sb.IndexOf("[Brivivel:Search:Start]") > -1 Then
-                x = 1
+            If line.IndexOf("[Brivivel:Search:Start]") > -1 Then
+                in_search = 1
             End If
 
-            If sb.IndexOf("[Brivivel:Search:End]") > -1 Then
-                x = 0
+            If line.IndexOf("[Brivivel:Search:End]") > -1 Then
+                in_search = 0
             End If
 
-            If sb.IndexOf("case '") > -1 And x = 1 Then
+            If line.IndexOf("case '") > -1 And in_search = 1 Then
 
-                If sb.IndexOf("' :") > -1 Or sb.IndexOf("':") > -1 Or sb.IndexOf(""" :") > -1 Or sb.IndexOf(""":") > -1 Then
+                If line.IndexOf("' :") > -1 Or line.IndexOf("':") > -1 Or line.IndexOf(""" :") > -1 Or line.IndexOf(""":") > -1 Then
 
                     ' The 6 is the length of "case '". For the line `case 'fade' :`, this gives
                     ' the id "fade".
-                    leg_start = sb.IndexOf("case '") + 6
-                    leg_end = sb.IndexOf("' :", leg_start)
+                    id_start = line.IndexOf("case '") + 6
+                    id_end = line.IndexOf("' :", id_start)
 
-                    If leg_end = -1 Then
-                        leg_end = sb.IndexOf("':", leg_start)
+                    If id_end = -1 Then
+                        id_end = line.IndexOf("':", id_start)
                     End If
 
-                    leg_id = sb.Substring(leg_start, leg_end - leg_start)
+                    transition_id = line.Substring(id_start, id_end - id_start)
 
                     ' The 10 is the length of "[Brivivel:", so "[Brivivel:Fade]" gives the name "Fade".
-                    Dim s_start As Integer = sb.IndexOf("[Brivivel:") + 10
-                    Dim s_end As Integer = sb.IndexOf("]", s_start)
+                    Dim name_start As Integer = line.IndexOf("[Brivivel:") + 10
+                    Dim name_end As Integer = line.IndexOf("]", name_start)
 
-                    ' When "[Brivivel:" is absent, IndexOf gives -1, so s_start is 9, and the
+                    ' When "[Brivivel:" is absent, IndexOf gives -1, so name_start is 9, and the
                     ' display name falls back to the id.
-                    If s_start > 9 And s_end > -1 Then
+                    If name_start > 9 And name_end > -1 Then
 
-                        leg_n = sb.Substring(s_start, s_end - s_start)
+                        transition_name = line.Substring(name_start, name_end - name_start)
 
                     Else
 
-                        leg_n = leg_id
+                        transition_name = transition_id
 
                     End If
 
                     ' Both maps are kept in step, one name→id and one id→name.
-                    transition_list.Add(leg_n, leg_id)
-                    transition_list_r.Add(leg_id, leg_n)
+                    transition_list.Add(transition_name, transition_id)
+                    transition_list_r.Add(transition_id, transition_name)
 
                 End If
 

@@ -103,7 +103,7 @@ Partial Public Class window_flash
 
                 ' SelectedItem changes once the item is removed, so the name is kept for the
                 ' status text.
-                Dim debug_scene = flash_scene.SelectedItem
+                Dim removed_scene = flash_scene.SelectedItem
 
                 ' Every scene element with the selected name matches, so duplicate names are all
                 ' removed together.
@@ -120,9 +120,9 @@ Partial Public Class window_flash
 
                 ' The previous scene is selected first, so the removal never leaves nothing selected.
                 flash_scene.SelectedIndex = old_scene_item_slot
-                flash_scene.Items.Remove(debug_scene)
+                flash_scene.Items.Remove(removed_scene)
 
-                label_s.Text = "Deleted " & debug_scene
+                label_s.Text = "Deleted " & removed_scene
             End If
         End If
     End Sub

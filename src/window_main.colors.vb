@@ -60,18 +60,18 @@ Partial Public Class window_main
                     ' If the text cannot be converted, the panel keeps its old colour, but the
                     ' string is still written below.
                     Try
-                        player_panel.BackColor = ConvertToRbg(set_color)
+                        player_panel.BackColor = ConvertToRgb(set_color)
                     Catch ex As Exception
                     End Try
                 End If
         End Select
 
-        Dim ele_img = From n As XElement In My.Settings.internal_xml.<norrolia>(0).<fields>(0).<main>(0).Elements
+        Dim player_fields = From n As XElement In My.Settings.internal_xml.<norrolia>(0).<fields>(0).<main>(0).Elements
                         Where n.@color IsNot Nothing And n.@player = player
 
         ' The player's own element under main receives the string, not the panel's Color.
-        If ele_img.Count > 0 Then
-            For Each target_ele In ele_img
+        If player_fields.Count > 0 Then
+            For Each target_ele In player_fields
                 target_ele.@color = set_color
             Next
         End If
@@ -112,7 +112,7 @@ Partial Public Class window_main
                 setPlayerColor(player_selection, "#" & player_color_custom.Text)
             End If
         Catch ex As Exception
-            color_output.BackColor = ConvertToRbg(player_color_custom.Text)
+            color_output.BackColor = ConvertToRgb(player_color_custom.Text)
 
             ' Enter on text that cannot be converted marks the panel as "bad".
             If e.KeyCode = Keys.Enter Then

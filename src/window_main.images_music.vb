@@ -152,7 +152,7 @@ Partial Public Class window_main
             ' moment.
             music_menu.Items.Clear()
             For Each p As Process In System.Diagnostics.Process.GetProcesses()
-                Dim usp As Boolean = False
+                Dim music_player As Boolean = False
                 Dim process_name As String = p.ProcessName.ToLower()
 
                 ' getMusic receives this item as sender. Name carries the process id and Tag the
@@ -164,34 +164,34 @@ Partial Public Class window_main
                 ' Substring match on the lower-cased process name, and the first matching branch
                 ' wins. Only some players get an icon.
                 If process_name.IndexOf("firefox") > -1 Then
-                    usp = True
+                    music_player = True
                     music_process.Image = My.Resources.icon_firefox
                 ElseIf process_name.IndexOf("edge") > -1 Then
-                    usp = True
+                    music_player = True
                 ElseIf process_name.IndexOf("opera") > -1 Then
-                    usp = True
+                    music_player = True
                 ElseIf process_name.IndexOf("chrome") > -1 Then
-                    usp = True
+                    music_player = True
                     music_process.Image = My.Resources.icon_chrome
                 ElseIf process_name.IndexOf("winamp") > -1 Then
-                    usp = True
+                    music_player = True
                     music_process.Image = My.Resources.icon_winamp
                 ElseIf process_name.IndexOf("mpc") > -1 Then
-                    usp = True
+                    music_player = True
                     music_process.Image = My.Resources.icon_mpc
                 ElseIf process_name.IndexOf("foobar") > -1 Then
-                    usp = True
+                    music_player = True
                 ElseIf process_name.IndexOf("vlc") > -1 Then
-                    usp = True
+                    music_player = True
                     music_process.Image = My.Resources.icon_vlc
                 ElseIf process_name.IndexOf("spotify") > -1 Then
-                    usp = True
+                    music_player = True
                     music_process.Image = My.Resources.icon_spotify
                 ElseIf p.MainWindowTitle.ToLower().IndexOf("music") > -1 Then
-                    usp = True
+                    music_player = True
                 End If
 
-                If usp = True Then
+                If music_player = True Then
                     music_menu.Items.Add(music_process)
                 End If
             Next

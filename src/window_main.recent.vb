@@ -245,7 +245,7 @@ Partial Public Class window_main
         Return player_color_found
     End Function
 
-    Public Function ConvertToRbg(ByVal HexColor As String) As Color
+    Public Function ConvertToRgb(ByVal HexColor As String) As Color
         HexColor = Replace(HexColor, "#", "")
 
         ' "#FF8000" gives 255, 128, 0. A missing pair reads as 0. The result is always fully

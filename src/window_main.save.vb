@@ -347,8 +347,8 @@ Partial Public Class window_main
 
         ' Only @color is swapped here. Names and scores in the XML follow the text boxes at the
         ' next save.
-        Dim repla = From node In My.Settings.internal_xml.Elements("norrolia").ElementAtOrDefault(0).Elements("fields").ElementAtOrDefault(0).Elements("main").ElementAtOrDefault(0).Elements("field")
-        For Each node In repla
+        Dim main_fields = From node In My.Settings.internal_xml.Elements("norrolia").ElementAtOrDefault(0).Elements("fields").ElementAtOrDefault(0).Elements("main").ElementAtOrDefault(0).Elements("field")
+        For Each node In main_fields
             If node.@name = "p1" Then
                 node.@color = swap_cs2
             End If
@@ -363,14 +363,14 @@ Partial Public Class window_main
         ' change events first.
         Dim swap_ic1 As Integer = image_category_p1.SelectedIndex
         Dim swap_ic2 As Integer = image_category_p2.SelectedIndex
-        Dim swap_ci1 As Integer = image_p1.SelectedIndex
+        Dim swap_i1 As Integer = image_p1.SelectedIndex
         Dim swap_i2 As Integer = image_p2.SelectedIndex
 
 
         image_category_p1.SelectedIndex = swap_ic2
         image_category_p2.SelectedIndex = swap_ic1
         image_p1.SelectedIndex = swap_i2
-        image_p2.SelectedIndex = swap_ci1
+        image_p2.SelectedIndex = swap_i1
     End Sub
 
 End Class

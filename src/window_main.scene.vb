@@ -67,15 +67,15 @@ Partial Public Class window_main
                 New XElement("settings", New XElement("fonts", New XElement("font", "Arial"))) _
             ) _
         )
-        Dim stemp_id As String = "ABCDEFGHIJKLMNOPQRSTUVWXYZ0123456789"
+        Dim id_characters As String = "ABCDEFGHIJKLMNOPQRSTUVWXYZ0123456789"
         ' A new Random is seeded from the clock, so two templates built in quick succession can
         ' get the same id.
         Dim rand As New Random
         Dim builder As New System.Text.StringBuilder
         Dim ref As Integer
         For i As Integer = 1 To 8 Step 1
-            ref = rand.Next(0, stemp_id.Length)
-            builder.Append(stemp_id.Substring(ref, 1))
+            ref = rand.Next(0, id_characters.Length)
+            builder.Append(id_characters.Substring(ref, 1))
         Next
         ' The template's id element is created empty and filled here, so every call returns a
         ' document with a fresh eight-character id.
