@@ -1,5 +1,5 @@
 ' Stand-in for the Windows COM object "microsoft.XMLHTTP" (MSXML's XMLHTTP), which RequestText in
-' window_main.2.vb makes with CreateObject. Under Mono, CreateObject("x") makes the class of the
+' window_main.state.vb makes with CreateObject. Under Mono, CreateObject("x") makes the class of the
 ' program whose ProgId is "x", so src/NorroLia.vbproj compiles this file into the program off
 ' Windows only; on Windows the real COM object serves. Only the members the code calls are here.
 Imports System.IO
