@@ -221,7 +221,6 @@ Partial Public Class window_main
         Dim image_category As Object = image_category_p1.SelectedItem
         Dim image_category_id As Integer = image_category_p1.SelectedIndex
         Dim image_name As Object = image_p1.SelectedItem
-        Dim image_id As Integer = image_p1.SelectedIndex
 
         If image_category_id > 0 Then
             Dim m1 = From el As XElement In My.Settings.internal_images.<brivivel-images>(0).Elements Where el.Name = image_category Select el
